@@ -1,0 +1,4 @@
+Partial Public Class fAccise
+    Inherits System.Windows.Forms.Form
+
+End Class
