@@ -92,7 +92,7 @@ Public Class fImballaggi
         Try
             TrovaComboBox(Me)
         Catch ex As Exception
-            Libreria.Errore(ex, Reflection.MethodInfo.GetCurrentMethod)
+            Errore(ex, Reflection.MethodInfo.GetCurrentMethod)
         End Try
         ElencoTabelle = New ArrayList
 
@@ -121,7 +121,7 @@ Public Class fImballaggi
                             mlista.Add(New TAXX_CodiceDescrizione(codice, descrizione))
                         Next
                     Catch ex As Exception
-                        Libreria.Errore(ex, Reflection.MethodInfo.GetCurrentMethod)
+                        Errore(ex, Reflection.MethodInfo.GetCurrentMethod)
                     End Try
                     With mCombo
                         .DataSource = mlista

@@ -1248,7 +1248,7 @@ Public Class tmpMovimenti
 
         Catch ex As Exception
             PreparaXML = False
-            ex.Errore(MethodBase.GetCurrentMethod)
+            Errore(ex, MethodBase.GetCurrentMethod)
         End Try
     End Function
 
