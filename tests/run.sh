@@ -2,6 +2,8 @@
 # Builds the solution and runs the xunit tests under Mono (under Xvfb when there is no display).
 # Prints the result as a line "N passed, N failed"; exits non-zero when a test fails.
 set -uo pipefail
+# The program works in the Italian culture (amounts typed as "1.234,56", dates dd/MM/yyyy).
+export LANG=it_IT.UTF-8
 cd "$(dirname "$0")/.."
 dotnet build Accise.sln -nologo -v q || exit 1
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

@@ -55,7 +55,7 @@ Partial Public Class fAccise
                     If mov.DataSpedizione <> DataGaranzia Then
                         ' A date whose totals are all zero produces no guarantee row.
                         If ((Apertura <> 0) Or (ImportoSede <> 0) Or (ImportoAliquota <> 0) Or (ImportoSedeNonIncassato <> 0)) Then
-                            Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", Apertura, ImportoSede, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
+                            Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", ImportoSede, Apertura, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
                             ' An existing guarantee for the same key is updated in place instead
                             ' of duplicated, so re-running the calculation does not stack rows.
                             If Garanzie.Contains(gar) Then
@@ -93,7 +93,7 @@ Partial Public Class fAccise
 
                 ' The last date group is never closed inside the loop, so it is flushed here.
                 If ((Apertura <> 0) Or (ImportoSede <> 0) Or (ImportoAliquota <> 0) Or (ImportoSedeNonIncassato <> 0)) Then
-                    Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", Apertura, ImportoSede, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
+                    Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", ImportoSede, Apertura, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
                     If Garanzie.Contains(gar) Then
                         GaranziaConfronto = gar
                         Dim garE As tmpGaranzie = Garanzie.Find(AddressOf TrovaGaranzia)
@@ -178,7 +178,7 @@ Partial Public Class fAccise
                 End If
                 If mov.DataSpedizione <> DataGaranzia Then
                     If ((Rileggi) AndAlso ((Apertura <> 0) Or (ImportoSede <> 0) Or (ImportoAliquota <> 0) Or (ImportoSedeNonIncassato <> 0))) Then
-                        Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", Apertura, ImportoSede, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
+                        Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", ImportoSede, Apertura, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
                         If Garanzie.Contains(gar) Then
                             GaranziaConfronto = gar
                             Dim garE As tmpGaranzie = Garanzie.Find(AddressOf TrovaGaranzia)
@@ -220,7 +220,7 @@ Partial Public Class fAccise
             Next
 
             If ((Rileggi) AndAlso ((Apertura <> 0) Or (ImportoSede <> 0) Or (ImportoAliquota <> 0) Or (ImportoSedeNonIncassato <> 0))) Then
-                Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", Apertura, ImportoSede, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
+                Dim gar As New tmpGaranzie(DataGaranzia, "F", "I", ImportoSede, Apertura, ImportoAliquota, ImportoSedeNonIncassato, Rimanenza, "", "")
                 If Garanzie.Contains(gar) Then
                     GaranziaConfronto = gar
                     Dim garE As tmpGaranzie = Garanzie.Find(AddressOf TrovaGaranzia)
