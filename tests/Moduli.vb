@@ -1,0 +1,66 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Accise
+
+' The forms all run on one thread: WinForms under Mono does not take tests in parallel.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Helpers of the module tests: opens a module as fAvvio opens it, calls the form's own private
+''' methods, and answers the program's message boxes as a user would (OK, or Yes to a question).
+''' </summary>
+Public Module Moduli
+
+    Public Function ApriModulo(Of T As Form)(TipoGestione As Short) As T
+        Dim App As New Libreria.cApplicazione("Accise telematiche", "N", "")
+        App.TipoGestione = TipoGestione
+        Dim Modulo = CType(Activator.CreateInstance(GetType(T), App, New fAvvio), T)
+        Modulo.Show()
+        Application.DoEvents()
+        Return Modulo
+    End Function
+
+    Public Function Chiama(Modulo As Object, Metodo As String, ParamArray Argomenti() As Object) As Object
+        Dim Mi = Modulo.GetType.GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Using New RispostaAutomatica
+            Return Mi.Invoke(Modulo, Argomenti)
+        End Using
+    End Function
+
+    Public Function Campo(Of T)(Modulo As Object, Nome As String) As T
+        Return CType(Modulo.GetType.GetField(Nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Modulo), T)
+    End Function
+
+    Public Function CartellaTemporanea() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString)).FullName
+    End Function
+
+    ''' <summary>
+    ''' While it lives, every message box the program opens is answered: Yes where it asks,
+    ''' OK otherwise. The texts shown are kept in Messaggi.
+    ''' </summary>
+    Public Class RispostaAutomatica
+        Implements IDisposable
+        Public Shared ReadOnly Messaggi As New List(Of String)
+        Private ReadOnly Timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler Timer.Tick, AddressOf Rispondi
+            Timer.Start()
+        End Sub
+
+        Private Sub Rispondi(sender As Object, e As EventArgs)
+            For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToList
+                If Finestra.GetType.Name = "MessageBoxForm" Then
+                    Messaggi.Add(String.Join(" ", Finestra.Controls.Cast(Of Control).Select(Function(c) c.Text)) & Finestra.Text)
+                    Dim Risposta = If(Finestra.Controls.OfType(Of Button).Count > 1, DialogResult.Yes, DialogResult.OK)
+                    Finestra.DialogResult = Risposta
+                End If
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Timer.Dispose()
+        End Sub
+    End Class
+End Module
