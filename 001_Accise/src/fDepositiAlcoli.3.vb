@@ -284,9 +284,9 @@ Partial Public Class fDepositiAlcoli
       dgMovimenti.Columns("ProgressivoRecord").Width = 40
       dgMovimenti.Columns("ProgressivoRecord").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-      dgMovimenti.Columns("Qta_Lt_Idrati").Width = 60
-      dgMovimenti.Columns("Qta_Lt_Idrati").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      dgMovimenti.Columns("Qta_Lt_Idrati").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+      dgMovimenti.Columns("Qta_lt_idrati").Width = 60
+      dgMovimenti.Columns("Qta_lt_idrati").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      dgMovimenti.Columns("Qta_lt_idrati").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
       dgMovimenti.Columns("TipoStoccaggio").Width = 40
       dgMovimenti.Columns("TipoStoccaggio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
       dgMovimenti.Columns("VolumeConfezioni").Width = 60

@@ -329,7 +329,7 @@ Partial Public Class fDepositiAlcoli
 
         TipiRegistro = New List(Of TAXX_CodiceDescrizione)
         Try
-            Uffici.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
+            TipiRegistro.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
             Dim Nome As String = Path.Combine(mApp.CartellaXML, "TA15_TipoRegistro.xml")
             If File.Exists(Nome) Then
                 Dim documento As XElement = XElement.Load(Nome)
