@@ -37,11 +37,10 @@ Public Module Moduli
 
     ''' <summary>
     ''' While it lives, every message box the program opens is answered: Yes where it asks,
-    ''' OK otherwise. The texts shown are kept in Messaggi.
+    ''' OK otherwise.
     ''' </summary>
     Public Class RispostaAutomatica
         Implements IDisposable
-        Public Shared ReadOnly Messaggi As New List(Of String)
         Private ReadOnly Timer As New Timer With {.Interval = 50}
 
         Public Sub New()
@@ -52,7 +51,6 @@ Public Module Moduli
         Private Sub Rispondi(sender As Object, e As EventArgs)
             For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToList
                 If Finestra.GetType.Name = "MessageBoxForm" Then
-                    Messaggi.Add(String.Join(" ", Finestra.Controls.Cast(Of Control).Select(Function(c) c.Text)) & Finestra.Text)
                     Dim Risposta = If(Finestra.Controls.OfType(Of Button).Count > 1, DialogResult.Yes, DialogResult.OK)
                     Finestra.DialogResult = Risposta
                 End If
