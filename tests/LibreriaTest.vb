@@ -19,4 +19,19 @@ Public Class LibreriaTest
         Assert.Equal(SqlDbType.DateTime, cDB.TipoCampo(61))
     End Sub
 
+    ''' <summary>
+    ''' The licence check asks for an activation code against this machine's id, and neither a
+    ''' closed dialog nor a wrong code activates the program.
+    ''' </summary>
+    <Fact>
+    Public Sub Attivazione_RifiutaCodiceErratoOAssente()
+        For Each Codice In {Nothing, "00-00-BE-00-00-FE-00-00"}
+            Using Risposta As New RispostaAutomatica(Codice)
+                Dim App As New cApplicazione("Accise telematiche", "N", "")
+                Assert.False(App.Attivata)
+                Assert.StartsWith("{", Risposta.IdMostrato)
+            End Using
+        Next
+    End Sub
+
 End Class

@@ -12,7 +12,10 @@ Imports Accise
 Public Module Moduli
 
     Public Function ApriModulo(Of T As Form)(TipoGestione As Short) As T
-        Dim App As New Libreria.cApplicazione("Accise telematiche", "N", "")
+        Dim App As Libreria.cApplicazione
+        Using New RispostaAutomatica
+            App = New Libreria.cApplicazione("Accise telematiche", "N", "")
+        End Using
         App.TipoGestione = TipoGestione
         Dim Modulo = CType(Activator.CreateInstance(GetType(T), App, New fAvvio), T)
         Modulo.Show()
@@ -37,13 +40,16 @@ Public Module Moduli
 
     ''' <summary>
     ''' While it lives, every message box the program opens is answered: Yes where it asks,
-    ''' OK otherwise.
+    ''' OK otherwise. The activation dialog is closed, or confirmed with the code given.
     ''' </summary>
     Public Class RispostaAutomatica
         Implements IDisposable
         Private ReadOnly Timer As New Timer With {.Interval = 50}
+        Private ReadOnly Attivazione As String
+        Public IdMostrato As String
 
-        Public Sub New()
+        Public Sub New(Optional CodiceAttivazione As String = Nothing)
+            Attivazione = CodiceAttivazione
             AddHandler Timer.Tick, AddressOf Rispondi
             Timer.Start()
         End Sub
@@ -53,6 +59,14 @@ Public Module Moduli
                 If Finestra.GetType.Name = "MessageBoxForm" Then
                     Dim Risposta = If(Finestra.Controls.OfType(Of Button).Count > 1, DialogResult.Yes, DialogResult.OK)
                     Finestra.DialogResult = Risposta
+                ElseIf TypeOf Finestra Is Libreria.fAttivazione Then
+                    IdMostrato = Finestra.Controls.Find("tbComputerID", True)(0).Text
+                    If Attivazione Is Nothing Then
+                        Finestra.DialogResult = DialogResult.Cancel
+                    Else
+                        Finestra.Controls.Find("tbAttivazione", True)(0).Text = Attivazione
+                        CType(Finestra.Controls.Find("btnConferma", True)(0), Button).PerformClick()
+                    End If
                 End If
             Next
         End Sub
