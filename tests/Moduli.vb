@@ -30,6 +30,16 @@ Public Module Moduli
         End Using
     End Function
 
+    ''' <summary>
+    ''' Calls a method that opens a dialog, and fills that dialog as a user would with Compila.
+    ''' </summary>
+    Public Function ChiamaConDialogo(Modulo As Object, Metodo As String, Compila As Action(Of Form), ParamArray Argomenti() As Object) As Object
+        Dim Mi = Modulo.GetType.GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Using New RispostaAutomatica(Dialogo:=Compila)
+            Return Mi.Invoke(Modulo, Argomenti)
+        End Using
+    End Function
+
     Public Function Campo(Of T)(Modulo As Object, Nome As String) As T
         Return CType(Modulo.GetType.GetField(Nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Modulo), T)
     End Function
@@ -40,16 +50,20 @@ Public Module Moduli
 
     ''' <summary>
     ''' While it lives, every message box the program opens is answered: Yes where it asks,
-    ''' OK otherwise. The activation dialog is closed, or confirmed with the code given.
+    ''' OK otherwise. The activation dialog is closed, or confirmed with the code given; any other
+    ''' dialog is handed once to Dialogo.
     ''' </summary>
     Public Class RispostaAutomatica
         Implements IDisposable
         Private ReadOnly Timer As New Timer With {.Interval = 50}
         Private ReadOnly Attivazione As String
+        Private ReadOnly Dialogo As Action(Of Form)
+        Private ReadOnly Compilati As New List(Of Form)
         Public IdMostrato As String
 
-        Public Sub New(Optional CodiceAttivazione As String = Nothing)
+        Public Sub New(Optional CodiceAttivazione As String = Nothing, Optional Dialogo As Action(Of Form) = Nothing)
             Attivazione = CodiceAttivazione
+            Me.Dialogo = Dialogo
             AddHandler Timer.Tick, AddressOf Rispondi
             Timer.Start()
         End Sub
@@ -67,6 +81,9 @@ Public Module Moduli
                         Finestra.Controls.Find("tbAttivazione", True)(0).Text = Attivazione
                         CType(Finestra.Controls.Find("btnConferma", True)(0), Button).PerformClick()
                     End If
+                ElseIf Dialogo IsNot Nothing AndAlso Finestra.Modal AndAlso Not Compilati.Contains(Finestra) Then
+                    Compilati.Add(Finestra)
+                    Dialogo(Finestra)
                 End If
             Next
         End Sub

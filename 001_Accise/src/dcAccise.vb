@@ -13,6 +13,7 @@ Imports System.Reflection
 ''' <item>dbo.spCalcoloAccisa @Data datetime, @SiglaCEE nvarchar(2), @CodArt nvarchar(50),
 ''' @Quantita decimal(18,6), @Importo decimal(18,2) OUTPUT</item>
 ''' <item>dbo.spRigheDocumento @Tipo nvarchar(1), @Anno smallint, @Serie nvarchar(3), @Numero int</item>
+''' <item>dbo.spAcciseOli @DataInizio datetime, @DataFine datetime (rows as tmpMovimentoB)</item>
 ''' </list>
 ''' </summary>
 Public Class dcAccise
@@ -60,6 +61,16 @@ Public Class dcAccise
                                      <ParameterAttribute(Name:="Numero", DbType:="Int")> ByVal Numero As Integer) As ISingleResult(Of tmpMovimenti)
         Dim result As IExecuteResult = Me.ExecuteMethodCall(Me, CType(MethodInfo.GetCurrentMethod, MethodInfo), Tipo, Anno, Serie, Numero)
         Return CType(result.ReturnValue, ISingleResult(Of tmpMovimenti))
+    End Function
+
+    ''' <summary>
+    ''' Movimenti di prodotti energetici del periodo letti dai documenti del gestionale.
+    ''' </summary>
+    <FunctionAttribute(Name:="dbo.spAcciseOli")> _
+    Public Function spAcciseOli(<ParameterAttribute(Name:="DataInizio", DbType:="DateTime")> ByVal DataInizio As Date, _
+                                <ParameterAttribute(Name:="DataFine", DbType:="DateTime")> ByVal DataFine As Date) As ISingleResult(Of tmpMovimentoB)
+        Dim result As IExecuteResult = Me.ExecuteMethodCall(Me, CType(MethodInfo.GetCurrentMethod, MethodInfo), DataInizio, DataFine)
+        Return CType(result.ReturnValue, ISingleResult(Of tmpMovimentoB))
     End Function
 
 End Class

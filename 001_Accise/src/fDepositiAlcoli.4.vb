@@ -370,7 +370,7 @@ Partial Public Class fDepositiAlcoli
         Return Me.tbCodiceUA.Text & Me.dtpDataElaborazione.Value.ToString("MMdd") & ".C" & CShort(Me.tbProgressivoInterchange.Text).ToString("00")
     End Function
 
-    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDataElaborazione.ValueChanged
         Me.tbNomeFlusso.Text = PreparaNomeFlusso()
     End Sub
 

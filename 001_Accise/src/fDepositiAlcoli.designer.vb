@@ -1360,7 +1360,7 @@ Partial Class fDepositiAlcoli
         'BNMovimentiD
         '
         Me.BNMovimentiD.AddNewItem = Nothing
-        Me.BNMovimentiD.BindingSource = Me.BSGaranzie
+        Me.BNMovimentiD.BindingSource = Me.BSMovimentoD
         Me.BNMovimentiD.CountItem = Me.ToolStripLabel2
         Me.BNMovimentiD.DeleteItem = Nothing
         Me.BNMovimentiD.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripSeparator4, Me.ToolStripTextBox2, Me.ToolStripLabel2, Me.ToolStripSeparator5, Me.ToolStripButton9, Me.ToolStripButton10, Me.ToolStripSeparator6, Me.BNDAggiungi, Me.BNDElimina, Me.BNDModifica, Me.BNDRicalcola})

@@ -376,7 +376,19 @@ Public Class fDepositiOli
             Rileggi = True
         End If
         If Rileggi AndAlso mApp.IntegratoConBusiness Then
-
+            Using dc As New dcAccise(mApp.DBAzienda.Connessione)
+                For Each Movimento As tmpMovimentoB In dc.spAcciseOli(dtpDataInizio.Value.Date, dtpDataFine.Value.Date)
+                    ' A movement already in the list is replaced in place, so rereading the same
+                    ' period does not add duplicate rows.
+                    Dim Posizione As Integer = Movimenti.IndexOf(Movimento)
+                    If Posizione >= 0 Then
+                        Movimenti(Posizione) = Movimento
+                    Else
+                        Movimenti.Add(Movimento)
+                    End If
+                Next
+                Movimenti.Sort()
+            End Using
         End If
         PreparaGrigliaMovimenti()
     End Sub
@@ -473,7 +485,7 @@ Public Class fDepositiOli
         Dim Progressivo As Short = Convert.ToInt16(tbProgressivoInterchange.Text)
         Return CodiceUA & DataFlusso & Estensione & Progressivo.ToString("00")
     End Function
-    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDataElaborazione.ValueChanged
         tbNomeFlusso.Text = PreparaNomeFlusso()
     End Sub
     Private Sub tbCodiceUA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCodiceUA.TextChanged
@@ -615,6 +627,7 @@ Public Class fDepositiOli
     ''' </summary>
     Private Sub SalvaSituazione()
         Dim wFileConfig As String = System.IO.Path.Combine(mApp.CartellaXML, "tmpMovimentiB.xml")
+        SalvaParametri()
         If File.Exists(wFileConfig) Then File.Delete(wFileConfig)
         If Movimenti.Count > 0 Then
             Using wWriter As XmlWriter = System.Xml.XmlWriter.Create(wFileConfig)
@@ -666,6 +679,9 @@ Public Class fDepositiOli
             .AutoGenerateColumns = False
             .MultiSelect = False
             .AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.Beige
+            ' Movements are added through the dialog, as in the sister modules. Mono's grid, when
+            ' the list's first row is added, moves onto its new-row line, calls AddNew and throws.
+            .AllowUserToAddRows = False
         End With
         dgMovimenti.AutoResizeColumns()
         ' Columns are looked up by Name, so the designer column names must stay as they are.

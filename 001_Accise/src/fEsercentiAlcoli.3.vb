@@ -90,7 +90,7 @@ Partial Public Class fEsercentiAlcoli
                    ".C" & _
                    Convert.ToInt16(tbProgressivoInterchange.Text).ToString("00"))
     End Function
-    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpDataElaborazione_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDataElaborazione.ValueChanged
         tbNomeFlusso.Text = PreparaNomeFlusso()
     End Sub
     Private Sub tbCodiceUA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCodiceUA.TextChanged

@@ -294,7 +294,7 @@ Public Class fRecordMovimentiE
         End If
     End Sub
 
-    Private Sub SoloNumeri_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub SoloNumeri_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbAnnoRiferimento.KeyPress
         Dim contr As TextBox = sender
         If (Not Char.IsDigit(e.KeyChar)) And Not (e.KeyChar = Convert.ToChar(Keys.Back)) Then
             e.Handled = True
