@@ -20,6 +20,7 @@ Public Class TabelleTest
                 Dim Prodotti = Campo(Of List(Of Libreria.TA20_ProdottiAlcoli))(Zoom, "Prodotti")
                 Assert.Equal(7, Prodotti.Count)
                 Assert.Contains(Prodotti, Function(p) p.ProdottoCPA = "W200")
+                Assert.Equal(7, Zoom.Controls.Find("dgvZoom", True).Cast(Of DataGridView).Single.Rows.Count)
             End Using
         End Using
     End Sub

@@ -186,7 +186,6 @@ Public Class fZoomProdotti
             .ReadOnly = True
             .DataPropertyName = "DettaglioDenominazione"
             ' The column is hidden but keeps the value that RowEnter copies into the detail label.
-            .Width = 0
             .Visible = False
         End With
         Me.dgvZoom.DataSource = BSProdotti
