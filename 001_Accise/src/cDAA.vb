@@ -785,7 +785,9 @@ Public Class cDAA
             Riga.Append(_DataTrasmissione.ToString("yyyyMMdd")) 'Data Trasmissione
             Riga.Append("A")
             Riga.Append(vbTab)
-            Riga.Append(NumeroRecord.ToString.PadLeft(4, "0"c)) 'Numero Riga
+            ' The header is line 1, so the A line is line 2 and the C lines follow from 3, as the
+            ' J, D and E lines of the other messages.
+            Riga.Append((NumeroRecord + 1).ToString.PadLeft(4, "0"c)) 'Numero Riga
             Riga.Append(vbTab)
             Riga.Append(NumeroRecord.ToString.PadLeft(4, "0"c)) 'Numero documento accompagnamento
             Riga.Append(vbTab)

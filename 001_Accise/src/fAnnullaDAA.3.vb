@@ -239,14 +239,14 @@ Partial Public Class fAnnullaDAA
         ' The file is CartellaXML\DAA\<Tag>.XML. When it is missing, the combo stays unbound and
         ' nothing is added to ElencoTabelle. In that case the positions in ElencoTabelle no longer
         ' match those in ElencoCombo.
-        If System.IO.File.Exists(Path.Combine(mApp.CartellaXML, "DAA\" & XMLpath)) = True Then
+        If System.IO.File.Exists(Path.Combine(mApp.CartellaXML, "DAA", XMLpath)) = True Then
           codici = New List(Of TAXX_CodiceDescrizione)
           Try
             ' Index 0 is always a placeholder with an empty code. PulisciCampiDettagliDAA selects
             ' index 0 to show it, which needs the combo's XML file to exist so that the list is
             ' bound.
             codici.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-            XMLpath = Path.Combine(mApp.CartellaXML, "DAA\" & XMLpath)
+            XMLpath = Path.Combine(mApp.CartellaXML, "DAA", XMLpath)
             XMLDoc = XElement.Load(XMLpath)
             ' Descendants() returns elements at any depth, and each one needs both a Codice and a
             ' Descrizione attribute. If one is missing, Attribute returns Nothing and .Value

@@ -334,14 +334,14 @@ Partial Public Class fCambioDestinazioneDAA
                 ' Combos without a Tag or without a file stay unbound but still become drop-down
                 ' lists.
                 NomeTabella = CType(cboBox.Tag, String) & ".XML"
-                If System.IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA\" & NomeTabella)) Then
+                If System.IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA", NomeTabella)) Then
                     Dim elencoT As New List(Of TAXX_CodiceDescrizione)
 
                     Try
                         ' The empty-code placeholder always sits at index 0. Other code relies on
                         ' this when it tests SelectedIndex > 0 or resets to index 0.
                         elencoT.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-                        Dim FileXML As String = IO.Path.Combine(mApp.CartellaXML, "DAA\" & NomeTabella)
+                        Dim FileXML As String = IO.Path.Combine(mApp.CartellaXML, "DAA", NomeTabella)
 
                         Dim xR As XElement = XElement.Load(FileXML)
                         ' Descendants walks every element at any depth. Each one needs Codice and

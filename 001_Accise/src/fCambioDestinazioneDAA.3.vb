@@ -315,11 +315,11 @@ Partial Public Class fCambioDestinazioneDAA
           cd = New cTrasporto
           With cd
             .IdentificativoUnitaTrasporto = rowt.Cells("IdentificativoUnitaTrasporto").Value
-            .IdentificazioneCommercialeSigilli = ""
-            .InformazioniAggiuntive = ""
-            .InformazioniSigilli = ""
-            .LinguaInformazioniAggiuntive = ""
-            .LinguaSigilli = ""
+            .IdentificazioneCommercialeSigilli = rowt.Cells("IdentificazioneCommercialeSigilli").Value
+            .InformazioniAggiuntive = rowt.Cells("InformazioniAggiuntive").Value
+            .InformazioniSigilli = rowt.Cells("InformazioniSigilli").Value
+            .LinguaInformazioniAggiuntive = rowt.Cells("LinguaInformazioniAggiuntive").Value
+            .LinguaSigilli = rowt.Cells("LinguaSigilli").Value
             .UnitaTrasporto = rowt.Cells("UnitaTrasporto").Value
             .ProgressivoTrasporto = rowt.Cells("ProgressivoTrasporto").Value
           End With

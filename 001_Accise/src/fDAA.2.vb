@@ -394,16 +394,16 @@ Partial Public Class fDAA
           Dim NomefileBackup As String = System.IO.Path.GetFileNameWithoutExtension(NomeFile)
           ' The timestamp is appended to the base name and the extension is always replaced by
           ' ".txt".
-          NomefileBackup &= Now.ToString("yyyyMMddhhmmss")
+          NomefileBackup &= Now.ToString("yyyyMMddHHmmss")
           NomefileBackup &= ".txt"
 
           ' The file is archived only after all rows have been read, including rows that were
           ' rejected. File.Copy does not overwrite, so if the archive name already exists the copy
           ' throws and the source file is not deleted.
-          If Not IO.Directory.Exists(tbCartellaDestinazione.Text & "\OLD") Then
-            IO.Directory.CreateDirectory(tbCartellaDestinazione.Text & "\OLD")
+          If Not IO.Directory.Exists(IO.Path.Combine(tbCartellaDestinazione.Text, "OLD")) Then
+            IO.Directory.CreateDirectory(IO.Path.Combine(tbCartellaDestinazione.Text, "OLD"))
           End If
-          IO.File.Copy(NomeFile, IO.Path.Combine(tbCartellaDestinazione.Text & "\OLD", NomefileBackup))
+          IO.File.Copy(NomeFile, IO.Path.Combine(tbCartellaDestinazione.Text, "OLD", NomefileBackup))
           IO.File.Delete(NomeFile)
         Catch ex As Exception
           Messaggio("Errore durante la copia del file invii. " & ex.Message, mApp.Titolo)

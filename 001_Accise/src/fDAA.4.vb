@@ -181,14 +181,11 @@ Partial Public Class fDAA
                         Dim myT As New cTrasporto
                         With myT
                             .IdentificativoUnitaTrasporto = CStr(R.Cells("IdentificativoUnitaTrasporto").Value)
-                            ' The grid has no columns for seals or for extra transport
-                            ' information. These fields are always sent as empty strings for each
-                            ' transport unit.
-                            .IdentificazioneCommercialeSigilli = ""
-                            .InformazioniAggiuntive = ""
-                            .InformazioniSigilli = ""
-                            .LinguaInformazioniAggiuntive = ""
-                            .LinguaSigilli = ""
+                            .IdentificazioneCommercialeSigilli = CStr(R.Cells("IdentificazioneCommercialeSigilli").Value)
+                            .InformazioniAggiuntive = CStr(R.Cells("InformazioniAggiuntive").Value)
+                            .InformazioniSigilli = CStr(R.Cells("InformazioniSigilli").Value)
+                            .LinguaInformazioniAggiuntive = CStr(R.Cells("LinguaInformazioniAggiuntive").Value)
+                            .LinguaSigilli = CStr(R.Cells("LinguaSigilli").Value)
                             .UnitaTrasporto = CStr(R.Cells("UnitaTrasporto").Value)
                             .ProgressivoTrasporto = CInt(R.Cells("ProgressivoTrasporto").Value)
                         End With

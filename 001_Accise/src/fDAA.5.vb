@@ -312,13 +312,13 @@ Partial Public Class fDAA
             c.DropDownStyle = ComboBoxStyle.DropDownList
             If c.Tag IsNot Nothing Then
                 Dim NomeFile As String = CStr(c.Tag) & ".XML"
-                If File.Exists(Path.Combine(mApp.CartellaXML, "DAA\" & NomeFile)) Then
+                If File.Exists(Path.Combine(mApp.CartellaXML, "DAA", NomeFile)) Then
                     Dim fx As List(Of TAXX_CodiceDescrizione) = New List(Of TAXX_CodiceDescrizione)
                     Try
                         ' The first entry has an empty code, so index 0 always means "nothing
                         ' chosen" and is stored as "".
                         fx.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-                        Dim PercorsoFile As String = Path.Combine(mApp.CartellaXML, "DAA\" & NomeFile)
+                        Dim PercorsoFile As String = Path.Combine(mApp.CartellaXML, "DAA", NomeFile)
                         xDoc = XElement.Load(PercorsoFile)
 
                         ' Descendants returns every nested element, and each one must carry Codice

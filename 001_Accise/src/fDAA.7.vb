@@ -51,9 +51,9 @@ Partial Public Class fDAA
         Dim Percorso As String = ""
         Dim NomeFile As String = "T012.XML"
 
-        If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA\" & NomeFile)) = True Then
+        If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA", NomeFile)) = True Then
             Try
-                Percorso = IO.Path.Combine(mApp.CartellaXML, "DAA\" & NomeFile)
+                Percorso = IO.Path.Combine(mApp.CartellaXML, "DAA", NomeFile)
                 Dim xRoot As XElement = XElement.Load(Percorso)
                 For Each xElem As XElement In xRoot.Descendants
                     ' Every descendant, nested ones included, must carry these attributes; a
@@ -80,7 +80,7 @@ Partial Public Class fDAA
                 NomeFile = "T013.XML"
                 ' Unlike T012, this file's existence is not checked; a missing file throws and is
                 ' reported by the catch below.
-                Percorso = IO.Path.Combine(mApp.CartellaXML, "DAA\" & NomeFile)
+                Percorso = IO.Path.Combine(mApp.CartellaXML, "DAA", NomeFile)
                 Dim xRoot As XElement = XElement.Load(Percorso)
                 For Each xElem As XElement In xRoot.Descendants
                     If xElem.Attribute("Codice").Value = Prodotto.UnitaMisura Then

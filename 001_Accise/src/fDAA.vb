@@ -39,6 +39,6 @@ Partial Public Class fDAA
     ''' This is Nothing until assigned. A List keeps insertion order and allows duplicates, so
     ''' nothing here stops the same entry appearing twice.
     ''' </summary>
-    Private ProdottoTesto As List(Of cProdottoTesto)
+    Private ProdottoTesto As New List(Of cProdottoTesto)
 
 End Class

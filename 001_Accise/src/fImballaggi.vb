@@ -103,14 +103,14 @@ Public Class fImballaggi
                 ' The Tag names the code table file in CartellaXML\DAA. For example, "T010" gives
                 ' T010.XML. Combos without a Tag are left unbound.
                 Dim FileXML As String = CStr(mCombo.Tag) & ".XML"
-                If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA\" & FileXML)) Then
+                If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA", FileXML)) Then
                     Dim mlista As New List(Of TAXX_CodiceDescrizione)
                     Dim rootX As XElement
                     Try
                         ' The placeholder must stay first, with an empty code. btnSalva_Click and
                         ' PulisciCampi rely on index 0.
                         mlista.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-                        Dim fileXMLCompleto As String = IO.Path.Combine(mApp.CartellaXML, "DAA\" & FileXML)
+                        Dim fileXMLCompleto As String = IO.Path.Combine(mApp.CartellaXML, "DAA", FileXML)
                         rootX = XElement.Load(fileXMLCompleto)
                         ' Every descendant element needs Codice and Descrizione attributes. On a
                         ' missing one the error is reported and the entries read so far are still

@@ -93,14 +93,14 @@ Public Class fMotiviInsoddisfazione
                 Dim FileXml As String = CStr(cmb.Tag) & ".XML"
                 ' The table file is the combo's Tag plus ".XML" under the DAA subfolder, e.g. Tag
                 ' "T025" gives DAA\T025.XML. A combo without its file gets no data source.
-                If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA\" & FileXml)) = True Then
+                If IO.File.Exists(IO.Path.Combine(mApp.CartellaXML, "DAA", FileXml)) = True Then
                     Dim tmpLista As New List(Of TAXX_CodiceDescrizione)
                     Try
                         Dim PathFileXml As String
                         ' The placeholder with an empty code sits at index 0. btnSalva treats
                         ' SelectedIndex 0 as "nothing chosen".
                         tmpLista.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-                        PathFileXml = IO.Path.Combine(mApp.CartellaXML, "DAA\" & FileXml)
+                        PathFileXml = IO.Path.Combine(mApp.CartellaXML, "DAA", FileXml)
                         Doc = XElement.Load(PathFileXml)
                         ' Every descendant element must carry Codice and Descrizione attributes.
                         ' On a failure the entries read so far are still bound.
@@ -163,7 +163,7 @@ Public Class fMotiviInsoddisfazione
             ' The number is stored as text, like the value btnSalva writes, and CInt converts it
             ' back when read.
             riga.Cells(0).Value = motivo.ProgressivoMotiviInsoddisfazione.ToString
-            riga.Cells("CodiceMotivo").Value = motivo.MotivoInsoddisfazione
+            riga.Cells("CodiceMotivo").Value = motivo.MotivoInsoddisfazione.ToString
             riga.Cells("InformazioniAggiuntive").Value = motivo.InformazioniAggiuntive
             riga.Cells("LinguaInformazioniAggiuntive").Value = motivo.LinguaInformazioniAggiuntive
         Next

@@ -385,13 +385,13 @@ Partial Public Class fRicDAA
                 ' The combo's Tag holds the table name. The file is CartellaXML\DAA\<Tag>.XML. A
                 ' combo without a Tag or without that file keeps its designer items.
                 Dim nomeTabella As String = CType(c.Tag, String) & ".XML"
-                If IO.File.Exists(System.IO.Path.Combine(mApp.CartellaXML, "DAA\" & nomeTabella)) Then
+                If IO.File.Exists(System.IO.Path.Combine(mApp.CartellaXML, "DAA", nomeTabella)) Then
                     Dim CodiciDescrizioni As New List(Of TAXX_CodiceDescrizione)
                     Try
                         ' The first entry has code "" so an unselected combo can be detected.
                         ' PulisciCampiDettagliDAA relies on it being at index 0.
                         CodiciDescrizioni.Add(New TAXX_CodiceDescrizione("", "Selezionare un elemento"))
-                        Dim nome As String = System.IO.Path.Combine(mApp.CartellaXML, "DAA\" & nomeTabella)
+                        Dim nome As String = System.IO.Path.Combine(mApp.CartellaXML, "DAA", nomeTabella)
                         Dim xr As XElement = XElement.Load(nome)
                         For Each a As XElement In xr.Descendants
                             ' Every descendant element must carry Codice and Descrizione
