@@ -44,6 +44,15 @@ Public Module Moduli
         Return CType(Modulo.GetType.GetField(Nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Modulo), T)
     End Function
 
+    ''' <summary>
+    ''' Connection string of a database on the SQL Server stand-in that tests/run.sh starts
+    ''' (port in SQLSERVER_STANDIN_PORT).
+    ''' </summary>
+    Public Function ConnessioneStandIn(Database As String) As String
+        Dim Porta = If(Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT"), "14330")
+        Return "Data Source=127.0.0.1," & Porta & ";Initial Catalog=" & Database & ";User ID=sa;Password=stand-in"
+    End Function
+
     Public Function CartellaTemporanea() As String
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString)).FullName
     End Function
