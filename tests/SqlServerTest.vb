@@ -57,4 +57,61 @@ Public Class SqlServerTest
         End Using
     End Sub
 
+    Private Const Procedura As String =
+        "CREATE PROCEDURE [dbo].[spCalcoloAccisa]" & vbCrLf &
+        "  @Data datetime, @SiglaCEE nvarchar(2), @CodArt nvarchar(50), @Quantita decimal(18,6)," & vbCrLf &
+        "  @Importo decimal(18,2) OUTPUT" & vbCrLf &
+        "AS" & vbCrLf &
+        "BEGIN" & vbCrLf &
+        "  SET NOCOUNT ON;" & vbCrLf &
+        "  SET @Importo = 0;" & vbCrLf &
+        "  SELECT @Importo = @Quantita * aliquota FROM aliquote WHERE stato = @SiglaCEE AND codart = @CodArt AND dal <= @Data;" & vbCrLf &
+        "  RETURN 1;" & vbCrLf &
+        "END"
+
+    Private Shared Function DBConProcedura() As cDB
+        Dim Db = NuovoDB()
+        Db.ExecuteNonQuery("CREATE TABLE aliquote (stato nvarchar(2), codart nvarchar(50), dal datetime, aliquota decimal(18,6))")
+        Db.ExecuteNonQuery("INSERT INTO aliquote VALUES (N'DE', N'W200', '2026-01-01 00:00:00.000', 0.0125)")
+        Db.ExecuteNonQuery("IF  EXISTS (SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[spCalcoloAccisa]') AND type in (N'P', N'PC')) DROP PROCEDURE [dbo].[spCalcoloAccisa]")
+        Db.ExecuteNonQuery(Procedura)
+        Return Db
+    End Function
+
+    <Fact>
+    Public Sub cStored_ParametriDerivatiEUscitaRiletta()
+        Dim Db = DBConProcedura()
+        Dim Stored As New cStored("spCalcoloAccisa", Db)
+        Assert.Equal({"@RETURN_VALUE", "@Data", "@SiglaCEE", "@CodArt", "@Quantita", "@Importo"}, Stored.Parametri.Cast(Of SqlParameter).Select(Function(p) p.ParameterName))
+        Assert.Equal(ParameterDirection.InputOutput, Stored.Parametri("@Importo").Direction)
+        Assert.Equal(CByte(2), Stored.Parametri("@Importo").Scale)
+        Stored.Parametri("@Data").Value = #3/2/2026#
+        Stored.Parametri("@SiglaCEE").Value = "DE"
+        Stored.Parametri("@CodArt").Value = "W200"
+        Stored.Parametri("@Quantita").Value = 675D
+        Assert.True(Stored.Esegui())
+        Assert.Equal(8.44D, Stored.Parametri("@Importo").Value)
+        Assert.Equal(1, Stored.Parametri("@RETURN_VALUE").Value)
+    End Sub
+
+    <Fact>
+    Public Sub dcAccise_ChiamataConParametroDiUscita()
+        Dim Db = DBConProcedura()
+        Using Contesto As New Global.Accise.dcAccise(New SqlConnection(Db.Connessione.ConnectionString))
+            Dim Importo As Decimal? = Nothing
+            Contesto.spCalcoloAccisa(#3/2/2026#, "DE", "W200", 100D, Importo)
+            Assert.Equal(1.25D, Importo.Value)
+            ' Before the rate is in force the duty is zero.
+            Contesto.spCalcoloAccisa(#12/31/2025#, "DE", "W200", 100D, Importo)
+            Assert.Equal(0D, Importo.Value)
+        End Using
+        ' A procedure the database does not hold gives the errors SqlClient gives for it.
+        Using Connessione As New SqlConnection(Db.Connessione.ConnectionString)
+            Connessione.Open()
+            Dim Comando As New SqlCommand("spInesistente", Connessione) With {.CommandType = CommandType.StoredProcedure}
+            Assert.Throws(Of InvalidOperationException)(Sub() SqlCommandBuilder.DeriveParameters(Comando))
+            Assert.Equal(2812, Assert.Throws(Of SqlException)(Sub() Comando.ExecuteNonQuery()).Number)
+        End Using
+    End Sub
+
 End Class

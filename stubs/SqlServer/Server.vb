@@ -8,7 +8,9 @@
 '
 ' It listens on 127.0.0.1 only. PRELOGIN answers "no encryption"; LOGIN7 takes any SQL user and
 ' opens the database named at login (created empty when new); LOGINACK gives a SQL Server 2008
-' version. SQL batches, attention and the reset-connection flag of a pooled connection are served.
+' version. SQL batches, RPC calls (stored procedures by name, sp_executesql with its output
+' parameters, and the parameter list SqlCommandBuilder.DeriveParameters asks for), attention and
+' the reset-connection flag of a pooled connection are served.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -70,6 +72,7 @@ Public Class Sessione
                     Case &H12 : Invia(RispostaPrelogin())
                     Case &H10 : Invia(RispostaLogin(Dati))
                     Case &H1 : Invia(EseguiBatch(Dati))
+                    Case &H3 : Invia(EseguiRpc(Dati))
                     Case &H6
                         Dim Risposta As New Tds
                         Risposta.Done(&H20, 0, 0)
@@ -190,5 +193,237 @@ Public Class Sessione
         Dim Risposta As New Tds
         Call New Esecutore(Connessione).Esegui(Testo, Risposta)
         Return Risposta
+    End Function
+
+    ''' <summary>
+    ''' An RPC request: sp_executesql, the parameter list of DeriveParameters, or a procedure by
+    ''' name; output parameters come back as RETURNVALUE tokens after the RETURNSTATUS.
+    ''' </summary>
+    Private Function EseguiRpc(Dati As Byte()) As Tds
+        Dim Risposta As New Tds
+        Dim Lettore As New LettoreRpc(Dati)
+        Dim Nome = Lettore.NomeProcedura
+        Dim Parametri = Lettore.Parametri
+        Try
+            Dim Semplice = Catalogo.NomeSemplice(Nome)
+            If Semplice.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
+                Dim Esecuzione As New Esecutore(Connessione, True)
+                For Each p In Parametri.Skip(2)
+                    Esecuzione.Variabili(p.Nome) = p.Valore
+                    Esecuzione.Tipi(p.Nome) = p.Tipo
+                Next
+                Esecuzione.Esegui(CStr(Parametri(0).Valore), Risposta)
+                For Each p In Parametri.Skip(2).Where(Function(x) x.Uscita)
+                    p.Valore = Esecuzione.Variabili(p.Nome)
+                Next
+                Risposta.ReturnStatus(0)
+            ElseIf Semplice.StartsWith("sp_procedure_params", StringComparison.OrdinalIgnoreCase) Then
+                ParametriProcedura(CStr(Parametri.First(Function(p) p.Nome.Equals("@procedure_name", StringComparison.OrdinalIgnoreCase)).Valore), Risposta)
+                Risposta.ReturnStatus(0)
+            Else
+                Dim Stato = Catalogo.Leggi(Connessione, Nome).Esegui(Connessione, Parametri, Risposta)
+                Risposta.ReturnStatus(Stato)
+            End If
+            For i = 0 To Parametri.Count - 1
+                If Parametri(i).Uscita Then Risposta.ReturnValue(i, Parametri(i).Tipo.Con(Parametri(i).Nome), Parametri(i).Valore)
+            Next
+            Risposta.Done(0, 0, 0, &HFE)
+        Catch ex As ErroreSql
+            Risposta.Errore(ex.Numero, ex.Message)
+            Risposta.Done(&H2, 0, 0, &HFE)
+        End Try
+        Return Risposta
+    End Function
+
+    ''' <summary>
+    ''' The rows of sp_procedure_params_100_managed: @RETURN_VALUE first, then each parameter with
+    ''' the SqlDbType SqlClient builds it with. An unknown procedure has no rows.
+    ''' </summary>
+    Private Sub ParametriProcedura(Nome As String, Risposta As Tds)
+        Dim Testo = Function(n As String) New Colonna With {.Nome = n, .Tipo = TipoColonna.NVarChar}
+        Dim Breve = Function(n As String) New Colonna With {.Nome = n, .Tipo = TipoColonna.SmallInt}
+        Dim Elenco As New List(Of Colonna) From {
+            Testo("PROCEDURE_NAME"), Testo("PARAMETER_NAME"), Breve("ORDINAL_POSITION"), Breve("PARAMETER_TYPE"),
+            Breve("DATA_TYPE"), Breve("MANAGED_DATA_TYPE"), New Colonna With {.Nome = "CHARACTER_MAXIMUM_LENGTH", .Tipo = TipoColonna.Int},
+            Breve("NUMERIC_PRECISION"), Breve("NUMERIC_SCALE"), Testo("TYPE_NAME"),
+            Testo("XML_CATALOGNAME"), Testo("XML_SCHEMANAME"), Testo("XML_SCHEMACOLLECTIONNAME"),
+            Testo("UDT_CATALOGNAME"), Testo("UDT_SCHEMANAME"), Testo("UDT_NAME"), Breve("SS_DATETIME_PRECISION")}
+        Dim Righe As New List(Of Object())
+        Dim Procedura = Catalogo.Cerca(Connessione, Nome)
+        If Procedura IsNot Nothing Then
+            Dim Riga = Function(NomeParametro As String, Posizione As Integer, Direzione As Short, Dichiarazione As String) As Object()
+                           Dim c = Colonna.DaDichiarazione(NomeParametro, Dichiarazione)
+                           Dim Base = Dichiarazione.ToLowerInvariant.Split("("c)(0).Trim
+                           Dim Lunghezza As Object = DBNull.Value
+                           If c.Tipo = TipoColonna.NVarChar OrElse c.Tipo = TipoColonna.VarChar OrElse c.Tipo = TipoColonna.Char OrElse c.Tipo = TipoColonna.VarBinary Then
+                               Dim n = Text.RegularExpressions.Regex.Match(Dichiarazione, "\(\s*(\d+)\s*\)")
+                               Lunghezza = If(n.Success, Integer.Parse(n.Groups(1).Value), 0)
+                           End If
+                           Dim Numerico = c.Tipo = TipoColonna.Decimal OrElse c.Tipo = TipoColonna.Int OrElse c.Tipo = TipoColonna.SmallInt OrElse c.Tipo = TipoColonna.TinyInt OrElse c.Tipo = TipoColonna.BigInt
+                           Return {Procedura.Nome, NomeParametro, CShort(Posizione), Direzione, CShort(0), TipoSqlClient(c.Tipo), Lunghezza,
+                                   If(Numerico, CObj(CShort(If(c.Tipo = TipoColonna.Decimal, c.Precisione, 10))), DBNull.Value),
+                                   If(Numerico, CObj(CShort(c.Scala)), DBNull.Value), Base,
+                                   DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value}
+                       End Function
+            Righe.Add(Riga("@RETURN_VALUE", 0, 4, "int"))
+            For i = 0 To Procedura.Parametri.Count - 1
+                Dim p = Procedura.Parametri(i)
+                Righe.Add(Riga(p.Nome, i + 1, CShort(If(p.Uscita, 2, 1)), p.Dichiarazione))
+            Next
+        End If
+        Risposta.Colonne(Elenco)
+        For Each r In Righe
+            Risposta.Riga(Elenco, r)
+        Next
+        Risposta.Done(&H10, &HC1, Righe.Count, &HFF)
+    End Sub
+
+    ''' <summary>System.Data.SqlDbType of each column type.</summary>
+    Private Shared Function TipoSqlClient(Tipo As TipoColonna) As Short
+        Select Case Tipo
+            Case TipoColonna.BigInt : Return 0
+            Case TipoColonna.Bit : Return 2
+            Case TipoColonna.Char : Return 3
+            Case TipoColonna.DateTime : Return 4
+            Case TipoColonna.Decimal : Return 5
+            Case TipoColonna.Float : Return 6
+            Case TipoColonna.Int : Return 8
+            Case TipoColonna.Money : Return 9
+            Case TipoColonna.SmallInt : Return 16
+            Case TipoColonna.Timestamp : Return 19
+            Case TipoColonna.TinyInt : Return 20
+            Case TipoColonna.VarBinary : Return 21
+            Case TipoColonna.VarChar : Return 22
+            Case Else : Return 12
+        End Select
+    End Function
+End Class
+
+''' <summary>Reads an RPC request: the procedure and its parameters with their types and values.</summary>
+Public Class LettoreRpc
+    Private ReadOnly Dati As Byte()
+    Private Posizione As Integer
+    Public ReadOnly NomeProcedura As String
+    Public ReadOnly Parametri As New List(Of Argomento)
+    Private Shared ReadOnly Latino As Encoding = Encoding.GetEncoding(1252)
+
+    Public Sub New(vDati As Byte())
+        Dati = vDati
+        Posizione = BitConverter.ToInt32(Dati, 0)
+        Dim Lunghezza = UShort2()
+        If Lunghezza = &HFFFF Then
+            Dim Id = UShort2()
+            NomeProcedura = If(Id = 10, "sp_executesql", "sp_" & Id)
+        Else
+            NomeProcedura = Encoding.Unicode.GetString(Leggi(Lunghezza * 2))
+        End If
+        UShort2()
+        While Posizione < Dati.Length
+            Dim a As New Argomento With {.Nome = Encoding.Unicode.GetString(Leggi(Byte1() * 2))}
+            Dim Stato = Byte1()
+            a.Uscita = (Stato And 1) <> 0
+            a.Predefinito = (Stato And 2) <> 0
+            LeggiValore(a)
+            Parametri.Add(a)
+        End While
+    End Sub
+
+    Private Function Byte1() As Integer
+        Posizione += 1
+        Return Dati(Posizione - 1)
+    End Function
+    Private Function UShort2() As Integer
+        Posizione += 2
+        Return BitConverter.ToUInt16(Dati, Posizione - 2)
+    End Function
+    Private Function Leggi(n As Integer) As Byte()
+        Dim b(n - 1) As Byte
+        Buffer.BlockCopy(Dati, Posizione, b, 0, n)
+        Posizione += n
+        Return b
+    End Function
+
+    ''' <summary>TYPE_INFO then the value, for the types SqlClient sends parameters as.</summary>
+    Private Sub LeggiValore(a As Argomento)
+        Dim Tipo = Byte1()
+        Dim c As New Colonna With {.Nome = a.Nome, .Tipo = TipoColonna.NVarChar}
+        a.Tipo = c
+        a.Valore = DBNull.Value
+        Select Case Tipo
+            Case &H26, &H68, &H6D, &H6E, &H6F, &H24
+                Dim Massimo = Byte1()
+                Dim l = Byte1()
+                c.Tipo = If(Tipo = &H68, TipoColonna.Bit, If(Tipo = &H6D, TipoColonna.Float, If(Tipo = &H6E, TipoColonna.Money, If(Tipo = &H6F, TipoColonna.DateTime, If(Tipo = &H24, TipoColonna.NVarChar,
+                         If(Massimo = 1, TipoColonna.TinyInt, If(Massimo = 2, TipoColonna.SmallInt, If(Massimo = 8, TipoColonna.BigInt, TipoColonna.Int))))))))
+                If l = 0 Then Exit Sub
+                Dim b = Leggi(l)
+                Select Case Tipo
+                    Case &H26 : a.Valore = If(l = 1, CLng(b(0)), If(l = 2, CLng(BitConverter.ToInt16(b, 0)), If(l = 4, CLng(BitConverter.ToInt32(b, 0)), BitConverter.ToInt64(b, 0))))
+                    Case &H68 : a.Valore = b(0) <> 0
+                    Case &H6D : a.Valore = If(l = 4, CDbl(BitConverter.ToSingle(b, 0)), BitConverter.ToDouble(b, 0))
+                    Case &H6E : a.Valore = If(l = 4, BitConverter.ToInt32(b, 0) / 10000D, ((CLng(BitConverter.ToInt32(b, 0)) << 32) Or BitConverter.ToUInt32(b, 4)) / 10000D)
+                    Case &H6F
+                        a.Valore = If(l = 4, #1/1/1900#.AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2)),
+                                      #1/1/1900#.AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) / 0.3)))
+                    Case &H24 : a.Valore = New Guid(b).ToString
+                End Select
+            Case &H6A, &H6C
+                Byte1()
+                c.Tipo = TipoColonna.Decimal
+                c.Precisione = CByte(Byte1())
+                c.Scala = CByte(Byte1())
+                Dim l = Byte1()
+                If l = 0 Then Exit Sub
+                Dim Segno = Byte1()
+                Dim b(15) As Byte
+                Buffer.BlockCopy(Leggi(l - 1), 0, b, 0, l - 1)
+                a.Valore = New Decimal(BitConverter.ToInt32(b, 0), BitConverter.ToInt32(b, 4), BitConverter.ToInt32(b, 8), Segno = 0, c.Scala)
+            Case &H28
+                c.Tipo = TipoColonna.DateTime
+                If Byte1() = 0 Then Exit Sub
+                Dim b = Leggi(3)
+                a.Valore = New DateTime(1, 1, 1).AddDays(b(0) Or (CInt(b(1)) << 8) Or (CInt(b(2)) << 16))
+            Case &H2A
+                c.Tipo = TipoColonna.DateTime
+                Dim Scala = Byte1()
+                Dim l = Byte1()
+                If l = 0 Then Exit Sub
+                Dim b = Leggi(l)
+                Dim Tempo As Long = 0
+                For i = l - 4 To 0 Step -1
+                    Tempo = (Tempo << 8) Or b(i)
+                Next
+                Dim Giorni = b(l - 3) Or (CInt(b(l - 2)) << 8) Or (CInt(b(l - 1)) << 16)
+                a.Valore = New DateTime(1, 1, 1).AddDays(Giorni).AddTicks(Tempo * CLng(Math.Pow(10, 7 - Scala)))
+            Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD
+                Dim Massimo = UShort2()
+                Dim Testo = Tipo <> &HA5 AndAlso Tipo <> &HAD
+                If Testo Then Leggi(5)
+                c.Tipo = If(Tipo = &HE7 OrElse Tipo = &HEF, TipoColonna.NVarChar, If(Tipo = &HA7, TipoColonna.VarChar, If(Tipo = &HAF, TipoColonna.Char, TipoColonna.VarBinary)))
+                Dim b As Byte()
+                If Massimo = &HFFFF Then
+                    b = LeggiPlp()
+                Else
+                    Dim l = UShort2()
+                    b = If(l = &HFFFF, Nothing, Leggi(l))
+                End If
+                If b Is Nothing Then Exit Sub
+                a.Valore = If(c.Tipo = TipoColonna.NVarChar, CObj(Encoding.Unicode.GetString(b)), If(Testo, CObj(Latino.GetString(b)), b))
+            Case Else
+                Throw New ErroreSql(8016, "The incoming TDS RPC parameter type " & Tipo.ToString("X2") & " is not served by the stand-in.")
+        End Select
+    End Sub
+
+    ''' <summary>A partially length-prefixed value (the MAX types): chunks up to a zero length.</summary>
+    Private Function LeggiPlp() As Byte()
+        Dim Totale = BitConverter.ToUInt64(Leggi(8), 0)
+        If Totale = &HFFFFFFFFFFFFFFFFUL Then Return Nothing
+        Dim Ris As New MemoryStream
+        Do
+            Dim l = BitConverter.ToInt32(Leggi(4), 0)
+            If l = 0 Then Exit Do
+            Ris.Write(Leggi(l), 0, l)
+        Loop
+        Return Ris.ToArray
     End Function
 End Class

@@ -69,8 +69,9 @@ Public Class Tds
                            End Sub)
     End Sub
 
-    Public Sub Done(Stato As Integer, Comando As Integer, Righe As Long)
-        Byte1(&HFD)
+    ''' <summary>DONE (&amp;HFD), DONEINPROC (&amp;HFF) or DONEPROC (&amp;HFE).</summary>
+    Public Sub Done(Stato As Integer, Comando As Integer, Righe As Long, Optional Token As Byte = &HFD)
+        Byte1(Token)
         UShort2(Stato)
         UShort2(Comando)
         Bytes(BitConverter.GetBytes(Righe))
@@ -94,24 +95,45 @@ Public Class Tds
         For Each c In Elenco
             Int4(If(c.Tipo = TipoColonna.Timestamp, 80, 0))
             UShort2(&H9)
-            Select Case c.Tipo
-                Case TipoColonna.TinyInt : Byte1(&H26) : Byte1(1)
-                Case TipoColonna.SmallInt : Byte1(&H26) : Byte1(2)
-                Case TipoColonna.Int : Byte1(&H26) : Byte1(4)
-                Case TipoColonna.BigInt : Byte1(&H26) : Byte1(8)
-                Case TipoColonna.Bit : Byte1(&H68) : Byte1(1)
-                Case TipoColonna.Float : Byte1(&H6D) : Byte1(8)
-                Case TipoColonna.Money : Byte1(&H6E) : Byte1(8)
-                Case TipoColonna.DateTime : Byte1(&H6F) : Byte1(8)
-                Case TipoColonna.Decimal : Byte1(&H6A) : Byte1(17) : Byte1(c.Precisione) : Byte1(c.Scala)
-                Case TipoColonna.NVarChar : Byte1(&HE7) : UShort2(8000) : Bytes(Collazione)
-                Case TipoColonna.VarChar : Byte1(&HA7) : UShort2(8000) : Bytes(Collazione)
-                Case TipoColonna.Char : Byte1(&HAF) : UShort2(8000) : Bytes(Collazione)
-                Case TipoColonna.VarBinary : Byte1(&HA5) : UShort2(8000)
-                Case TipoColonna.Timestamp : Byte1(&HA5) : UShort2(8)
-            End Select
+            TipoInfo(c)
             BVarchar(c.Nome)
         Next
+    End Sub
+
+    Public Sub TipoInfo(c As Colonna)
+        Select Case c.Tipo
+            Case TipoColonna.TinyInt : Byte1(&H26) : Byte1(1)
+            Case TipoColonna.SmallInt : Byte1(&H26) : Byte1(2)
+            Case TipoColonna.Int : Byte1(&H26) : Byte1(4)
+            Case TipoColonna.BigInt : Byte1(&H26) : Byte1(8)
+            Case TipoColonna.Bit : Byte1(&H68) : Byte1(1)
+            Case TipoColonna.Float : Byte1(&H6D) : Byte1(8)
+            Case TipoColonna.Money : Byte1(&H6E) : Byte1(8)
+            Case TipoColonna.DateTime : Byte1(&H6F) : Byte1(8)
+            Case TipoColonna.Decimal : Byte1(&H6A) : Byte1(17) : Byte1(c.Precisione) : Byte1(c.Scala)
+            Case TipoColonna.NVarChar : Byte1(&HE7) : UShort2(8000) : Bytes(Collazione)
+            Case TipoColonna.VarChar : Byte1(&HA7) : UShort2(8000) : Bytes(Collazione)
+            Case TipoColonna.Char : Byte1(&HAF) : UShort2(8000) : Bytes(Collazione)
+            Case TipoColonna.VarBinary : Byte1(&HA5) : UShort2(8000)
+            Case TipoColonna.Timestamp : Byte1(&HA5) : UShort2(8)
+        End Select
+    End Sub
+
+    Public Sub ReturnStatus(Valore As Integer)
+        Byte1(&H79)
+        Int4(Valore)
+    End Sub
+
+    ''' <summary>RETURNVALUE of an output parameter, in the type the caller declared.</summary>
+    Public Sub ReturnValue(Ordinale As Integer, c As Colonna, v As Object)
+        Byte1(&HAC)
+        UShort2(Ordinale)
+        BVarchar(c.Nome)
+        Byte1(1)
+        Int4(0)
+        UShort2(&H9)
+        TipoInfo(c)
+        Valore(c, v)
     End Sub
 
     Public Sub Riga(Elenco As IList(Of Colonna), Valori As Object())
@@ -122,7 +144,7 @@ Public Class Tds
     End Sub
 
     ''' <summary>One value in the column's TDS type; DBNull as the type's null.</summary>
-    Private Sub Valore(c As Colonna, v As Object)
+    Public Sub Valore(c As Colonna, v As Object)
         Dim Nullo = v Is Nothing OrElse TypeOf v Is DBNull
         Select Case c.Tipo
             Case TipoColonna.NVarChar, TipoColonna.VarChar, TipoColonna.Char, TipoColonna.VarBinary, TipoColonna.Timestamp
@@ -252,6 +274,13 @@ Public Class Colonna
             Case Else : Return Nothing
         End Select
         Return c
+    End Function
+
+    ''' <summary>The same type under another name.</summary>
+    Public Function Con(vNome As String) As Colonna
+        Dim Copia = CType(MemberwiseClone(), Colonna)
+        Copia.Nome = vNome
+        Return Copia
     End Function
 
     ''' <summary>The type of a value SQLite gives back, when nothing declares it.</summary>
