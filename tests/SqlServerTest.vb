@@ -18,7 +18,7 @@ Public Class SqlServerTest
     Public Sub cDB_VersioneComandiCampiETabellaTemporanea()
         Dim Db = NuovoDB()
         Assert.Equal(2008, Db.VersioneSQL)
-        Assert.Equal(0, Db.ExecuteNonQuery("IF  EXISTS (SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[ordertbl]') AND type in (N'U')) DROP TABLE [dbo].[ordertbl]"))
+        Assert.Equal(-1, Db.ExecuteNonQuery("IF  EXISTS (SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[ordertbl]') AND type in (N'U')) DROP TABLE [dbo].[ordertbl]"))
         Db.ExecuteNonQuery("CREATE TABLE [dbo].[ordertbl]([ot_nometab] [nvarchar](50) NOT NULL, [ot_instid] [int] NOT NULL, " &
                            "CONSTRAINT [PK_ordertbl] PRIMARY KEY CLUSTERED ([ot_nometab] ASC) WITH (PAD_INDEX  = OFF) ON [PRIMARY]) ON [PRIMARY]")
         Db.ExecuteNonQuery("CREATE TABLE [dbo].[tmpstampa]([id] [int] IDENTITY(1,1) NOT NULL, [instid] [int] NOT NULL, [importo] [decimal](18, 2) NULL, [data] [datetime] NULL, [ts] [timestamp] NULL)")

@@ -61,7 +61,22 @@ Public Class Esecutore
         Dim Sql = Traduttore.Traduci(Testo)
         If Sql Is Nothing Then Risposta.Done(Altre, 0, 0, Token) : Return True
 
-        Dim m = Regex.Match(Sql, "^DROP\s+PROC(EDURE)?\s+(IF\s+EXISTS\s+)?(.+)$", Opzioni)
+        ' IF [NOT] EXISTS (query) statement: the query may read the sys catalog.
+        Dim Se = Regex.Match(Sql, "^IF\s+(NOT\s+)?EXISTS\s*\(", Opzioni)
+        If Se.Success Then
+            Dim Fine = Chiusa(Sql, Se.Length - 1)
+            Sistema.Aggiorna(Connessione)
+            Dim Vero As Boolean
+            Using Comando = Crea("SELECT EXISTS(" & Sql.Substring(Se.Length, Fine - Se.Length) & ")")
+                Vero = CLng(Comando.ExecuteScalar) <> 0
+            End Using
+            If Vero Xor Se.Groups(1).Success Then Return Istruzione(Sql.Substring(Fine + 1), Altre, Risposta)
+            Risposta.Done(Altre, 0, 0, Token)
+            Return True
+        End If
+        If Regex.IsMatch(Sql, "\bsys\.\w+", Opzioni) Then Sistema.Aggiorna(Connessione)
+
+        Dim m = Regex.Match(Sql, "^DROP\s+(PROC|PROCEDURE|FUNCTION)\s+(IF\s+EXISTS\s+)?(.+)$", Opzioni)
         If m.Success Then
             Catalogo.Elimina(Connessione, m.Groups(3).Value)
             Risposta.Done(Altre, 0, 0, Token)
@@ -159,6 +174,20 @@ Public Class Esecutore
             End Using
         End Using
     End Sub
+
+    ''' <summary>The position of the parenthesis that closes the one at Apertura.</summary>
+    Private Shared Function Chiusa(Testo As String, Apertura As Integer) As Integer
+        Dim Livello = 0, Stringa = False
+        For i = Apertura To Testo.Length - 1
+            Dim c = Testo(i)
+            If c = "'"c Then Stringa = Not Stringa
+            If Stringa Then Continue For
+            If c = "("c Then Livello += 1
+            If c = ")"c Then Livello -= 1
+            If Livello = 0 Then Return i
+        Next
+        Throw New ErroreSql(102, "Incorrect syntax near '('.")
+    End Function
 
     Public Shared Function DividiVirgole(Testo As String) As List(Of String)
         Dim Ris As New List(Of String)

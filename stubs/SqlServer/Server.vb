@@ -4,7 +4,7 @@
 ' database in its own SQLite file in the data folder given at start; Microsoft.Data.Sqlite runs the
 ' SQL once Traduttore has turned the T-SQL that SQLite does not accept into SQLite's.
 '
-'   mono SqlServerStandIn.exe <port> <data folder>
+'   mono SqlServerStandIn.exe <port> <data folder> [DATABASE=seed.sql ...]
 '
 ' It listens on 127.0.0.1 only. PRELOGIN answers "no encryption"; LOGIN7 takes any SQL user and
 ' opens the database named at login (created empty when new); LOGINACK gives a SQL Server 2008
@@ -27,6 +27,22 @@ Public Class Server
         End If
         CartellaDati = Directory.CreateDirectory(args(1)).FullName
         SQLitePCL.Batteries_V2.Init()
+        ' Further arguments DATABASE=script.sql seed a database anew: the script's batches (split
+        ' at GO lines) run through the stand-in as a client's would.
+        For Each Seme In args.Skip(2)
+            Dim Nome = Seme.Split("="c)(0)
+            File.Delete(Path.Combine(CartellaDati, Nome.ToLowerInvariant & ".sqlite"))
+            Using Connessione = ApriDatabase(Nome)
+                For Each Batch In Text.RegularExpressions.Regex.Split(File.ReadAllText(Seme.Substring(Nome.Length + 1)), "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    If Batch.Trim = "" Then Continue For
+                    Dim Risposta As New Tds
+                    If Not New Esecutore(Connessione).Esegui(Batch, Risposta) Then
+                        Console.Error.WriteLine("Errore nel seme di " & Nome & ": " & Batch.Trim)
+                        Environment.Exit(1)
+                    End If
+                Next
+            End Using
+        Next
         Dim Ascolto As New TcpListener(IPAddress.Loopback, Integer.Parse(args(0)))
         Ascolto.Start()
         Console.WriteLine("SQL Server stand-in su 127.0.0.1," & args(0) & ", dati in " & CartellaDati)
@@ -42,6 +58,7 @@ Public Class Server
         Dim Connessione As New SqliteConnection("Data Source=" & Path.Combine(CartellaDati, Nome.ToLowerInvariant & ".sqlite"))
         Connessione.Open()
         Traduttore.RegistraFunzioni(Connessione)
+        Sistema.Prepara(Connessione)
         Return Connessione
     End Function
 End Class

@@ -58,14 +58,6 @@ Public Class Traduttore
         s = Regex.Replace(s, "\bISNULL\s*\(", "IFNULL(", Opzioni)
         s = Regex.Replace(s, "@@VERSION\b", "'" & Versione & "'", Opzioni)
 
-        ' IF EXISTS (SELECT * FROM sys.objects WHERE object_id = OBJECT_ID('[x]') ...) DROP TABLE [x]
-        Dim Guardia = Regex.Match(s, "^IF\s+EXISTS\s*\(.*OBJECT_ID\s*\(\s*'([^']*)'\s*\).*\)\s*DROP\s+(TABLE|VIEW|PROCEDURE|FUNCTION)\s+(.+)$", Opzioni)
-        If Guardia.Success Then
-            Dim Tipo = Guardia.Groups(2).Value.ToUpperInvariant
-            If Tipo = "PROCEDURE" OrElse Tipo = "FUNCTION" Then Return Nothing
-            Return "DROP " & Tipo & " IF EXISTS " & Guardia.Groups(3).Value.Trim
-        End If
-
         Dim Top = Regex.Match(s, "^SELECT\s+TOP\s*\(?\s*(\d+)\s*\)?\s+(.*)$", Opzioni)
         If Top.Success Then s = "SELECT " & Top.Groups(2).Value & " LIMIT " & Top.Groups(1).Value
 
