@@ -7,10 +7,12 @@ export LANG=it_IT.UTF-8
 cd "$(dirname "$0")/.."
 dotnet build Accise.sln -nologo -v q || exit 1
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-# The SQL Server stand-in the integrated-mode tests connect to, with its data in a fresh folder.
+# The SQL Server stand-in the integrated-mode tests connect to, with its data in a fresh folder
+# and the ERP's sample databases (stubs/ERP) loaded anew.
 export SQLSERVER_STANDIN_PORT=${SQLSERVER_STANDIN_PORT:-14330}
 dati=$(mktemp -d)
-mono stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe "$SQLSERVER_STANDIN_PORT" "$dati" &
+mono stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe "$SQLSERVER_STANDIN_PORT" "$dati" \
+  ARCPROC=stubs/ERP/arcproc.sql VINIROSSI=stubs/ERP/vinirossi.sql &
 standin=$!
 trap 'kill $standin 2>/dev/null; rm -rf "$dati"' EXIT
 for _ in $(seq 100); do (echo > /dev/tcp/127.0.0.1/"$SQLSERVER_STANDIN_PORT") 2>/dev/null && break; sleep 0.1; done

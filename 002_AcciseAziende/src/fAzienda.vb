@@ -35,7 +35,8 @@ Public Class fAzienda
   End Sub
 
   Private Sub bniAttiva_Click(ByVal sender As Object, ByVal e As EventArgs)
-    Dim vAzienda As String=mDT.Rows(BS.Position)("AzCodaz")
+    ' The row shown at the current position, also once the grid is sorted.
+    Dim vAzienda As String=CType(BS.Current, DataRowView)("AzCodaz")
     ' Raised before Close so handlers get the code while the form is still open.
     RaiseEvent AttivaAzienda(Me, New AttivaAziendaEventArgs(vAzienda))
     Me.Close()

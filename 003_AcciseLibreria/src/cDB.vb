@@ -158,12 +158,12 @@ Public Class cDB
       End If
       cmdSQL = New SqlCommand
       cmdSQL.Connection = mConnessione
-      If File.Exists("SQL\ElencoOggettiDB.xml") Then
+      If File.Exists(Path.Combine("SQL", "ElencoOggettiDB.xml")) Then
         Dima = New DataTable("Oggetto")
         Try
           Dima.Columns.Add("NomeOggetto", Type.GetType("System.String"))
           Dima.Columns.Add("TipoOggetto", Type.GetType("System.String"))
-          Dima.ReadXml("SQL\ElencoOggettiDB.xml")
+          Dima.ReadXml(Path.Combine("SQL", "ElencoOggettiDB.xml"))
           For Each Riga In Dima.Rows
             oggetto = Riga("NomeOggetto")
             Tipo = Riga("TipoOggetto")
@@ -439,6 +439,9 @@ Public Class cDB
       '  Prendere versione tabella da nome file
       '  Confrontare con variabile globale + metterla in variabile globale
       File = Directory.GetFiles("SQL", "*.xml")
+      ' The versions are taken in ascending name order, which Directory.GetFiles does not give on
+      ' every system.
+      Array.Sort(File)
       RaiseEvent CreaOggettoDB("Insert", "Inizio", File.Length)
       For Each Datt In File
         If Datt.Substring(4, 1) Like "[0-8]" Then ' Prevedere [0-7] lato server per tabelle comuni

@@ -21,7 +21,7 @@ Public Class fZoomDocumenti : Inherits fZoom
         End Select
     End Sub
 
-    Private Sub fZoomDocumenti_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub fZoomDocumenti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         spContenitore.Panel1Collapsed = False
         lbRicerca1.Text = "Codice cliente"
         lbRicerca2.Visible = False

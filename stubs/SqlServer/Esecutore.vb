@@ -236,11 +236,15 @@ Public Class Esecutore
                     Righe.Add(Valori)
                 End While
                 Dim Cast = Traduttore.TipiCast(Sql)
+                Dim Schema = Lettore.GetSchemaTable
                 Dim Elenco As New List(Of Colonna)
                 For c = 0 To Lettore.FieldCount - 1
                     Dim Nome = Lettore.GetName(c)
                     Dim Tipo As Colonna = Nothing
                     If Cast.ContainsKey(Nome) Then Tipo = Colonna.DaDichiarazione(Nome, Cast(Nome))
+                    ' A column of a table, aliased or not: its whole declaration in that table.
+                    Dim Tabella = Schema.Rows(c)("BaseTableName"), Origine = Schema.Rows(c)("BaseColumnName")
+                    If Tipo Is Nothing AndAlso TypeOf Tabella Is String AndAlso TypeOf Origine Is String Then Tipo = Colonna.DaDichiarazione(Nome, Dichiarata(CStr(Tabella), CStr(Origine)))
                     If Tipo Is Nothing Then Tipo = Colonna.DaDichiarazione(Nome, Dichiarazione(Sql, Nome))
                     If Tipo Is Nothing AndAlso Tipi.ContainsKey(Nome) AndAlso Tipi(Nome) IsNot Nothing Then Tipo = Tipi(Nome).Con(Nome)
                     If Tipo Is Nothing Then
@@ -279,6 +283,15 @@ Public Class Esecutore
             End Using
         Next
         Return Nothing
+    End Function
+
+    Private Function Dichiarata(Tabella As String, Nome As String) As String
+        Using Comando = Connessione.CreateCommand
+            Comando.CommandText = "SELECT type FROM pragma_table_info($t) WHERE name = $c COLLATE NOCASE"
+            Comando.Parameters.AddWithValue("$t", Tabella)
+            Comando.Parameters.AddWithValue("$c", Nome)
+            Return CStr(Comando.ExecuteScalar)
+        End Using
     End Function
 
     ''' <summary>SQLite's error as the SQL Server error the program would meet.</summary>

@@ -102,6 +102,9 @@ Public Class Sessione
                 End Select
             Loop
         Catch ex As IOException
+        Catch ex As Exception
+            ' A fault of the stand-in ends this connection only; the server goes on.
+            Console.Error.WriteLine(ex.ToString)
         Finally
             If Connessione IsNot Nothing Then Connessione.Dispose()
             Cliente.Close()

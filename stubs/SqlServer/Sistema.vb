@@ -14,6 +14,12 @@ Public Class Sistema
         {"rowversion", 189}, {"uniqueidentifier", 36}, {"text", 35}, {"ntext", 99}, {"image", 34}}
 
     Public Shared Sub Prepara(Connessione As SqliteConnection)
+        Connessione.CreateFunction("OBJECT_ID", Function(Nome As String) If(Nome Is Nothing, CType(Nothing, Integer?), Id(Nome)))
+        ' A connection taken again from SQLite's pool has the schema already.
+        Using Comando = Connessione.CreateCommand
+            Comando.CommandText = "SELECT COUNT(*) FROM pragma_database_list WHERE name = 'sys'"
+            If CLng(Comando.ExecuteScalar) > 0 Then Exit Sub
+        End Using
         Esegui(Connessione, "ATTACH DATABASE ':memory:' AS sys;" &
             "CREATE TABLE sys.objects (object_id int, name nvarchar(128), type char(2), type_desc nvarchar(60));" &
             "CREATE TABLE sys.columns (object_id int, name nvarchar(128), column_id int, system_type_id tinyint, user_type_id int, max_length smallint, " &
@@ -31,7 +37,6 @@ Public Class Sistema
                 Comando.ExecuteNonQuery()
             Next
         End Using
-        Connessione.CreateFunction("OBJECT_ID", Function(Nome As String) If(Nome Is Nothing, CType(Nothing, Integer?), Id(Nome)))
     End Sub
 
     ''' <summary>The object id of a name, as OBJECT_ID gives it: the same for [dbo].[x], dbo.x and x.</summary>
