@@ -81,34 +81,29 @@ Public Class IntegrazioneModuliTest
         Assert.Equal({9694D, 9190.84D, 9179D}, Garanzie.Select(Function(g) g.ImportoDisponibile))
     End Sub
 
-    <Fact>
-    Public Sub Accise_RileggiGaranzieEFlusso()
-        Using Modulo = ApriModuloIntegrato(Of fAccise)(1)
+    ''' <summary>Movements read again, guarantees computed, the flow generated.</summary>
+    Private Shared Sub RileggiGaranzieEFlusso(Of T As Form)(TipoGestione As Short, CampoMovimenti As String, CampoGaranzie As String, TipoFile As String)
+        Using Modulo = ApriModuloIntegrato(Of T)(TipoGestione)
             Dim Cartella = Parametri(Modulo)
             Chiama(Modulo, "CambiaPannello", 1)
             Chiama(Modulo, "CaricaMovimenti", True)
-            VerificaMovimenti(Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti"))
+            VerificaMovimenti(Campo(Of List(Of tmpMovimenti))(Modulo, CampoMovimenti))
             Chiama(Modulo, "CalcoloGaranzie", True)
-            VerificaGaranzie(Campo(Of List(Of tmpGaranzie))(Modulo, "Garanzie"))
+            VerificaGaranzie(Campo(Of List(Of tmpGaranzie))(Modulo, CampoGaranzie))
             Dim Righe = Genera(Modulo, Cartella)
             Assert.Equal(2 + 5 + 3, Righe.Length)
-            Assert.StartsWith("ALCOAV", Righe(1))
+            Assert.StartsWith(TipoFile, Righe(1))
         End Using
     End Sub
 
     <Fact>
+    Public Sub Accise_RileggiGaranzieEFlusso()
+        RileggiGaranzieEFlusso(Of fAccise)(1, "Movimenti", "Garanzie", "ALCOAV")
+    End Sub
+
+    <Fact>
     Public Sub DepositiAlcoli_RileggiGaranzieEFlusso()
-        Using Modulo = ApriModuloIntegrato(Of fDepositiAlcoli)(3)
-            Dim Cartella = Parametri(Modulo)
-            Chiama(Modulo, "CambiaPannello", 1)
-            Chiama(Modulo, "CaricaMovimenti", True)
-            VerificaMovimenti(Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC"))
-            Chiama(Modulo, "CalcoloGaranzie", True)
-            VerificaGaranzie(Campo(Of List(Of tmpGaranzie))(Modulo, "MovimentiF"))
-            Dim Righe = Genera(Modulo, Cartella)
-            Assert.Equal(2 + 5 + 3, Righe.Length)
-            Assert.StartsWith("ALCODA", Righe(1))
-        End Using
+        RileggiGaranzieEFlusso(Of fDepositiAlcoli)(3, "MovimentiC", "MovimentiF", "ALCODA")
     End Sub
 
     <Fact>
