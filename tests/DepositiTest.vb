@@ -78,13 +78,19 @@ Public Class DepositiTest
             Compila({"dtpDataSpedizione=02/03/2026", "dtpDataDocumento=02/03/2026", "cbTipoRichiesta=I", "cbTipoMovimentazione=S",
                      "tbProdotto_CPA=S200", "tbQta_Lt_Idrati=" & Litri, "tbQta_Lt_Anidri=40", "cbSiglaCEE=IT"}.Concat(Registro).ToArray)
         Using Modulo = ApriModulo(Of fDepositiAlcoli)(3)
+            ' Typed as a user would: each box is left, so its Validated handler files the value
+            ' under the register chosen.
             Modulo.cbTipoRegistro.SelectedValue = "XC"
             Modulo.cbUfficioRegistro.SelectedValue = "001100"
             Modulo.tbAnnoProtocollo.Text = "2026"
+            Chiama(Modulo, "tbAnnoProtocollo_Validated", Nothing, EventArgs.Empty)
             Modulo.tbNumProtocollo.Text = "5"
+            Chiama(Modulo, "tbNumProtocollo_Validated", Nothing, EventArgs.Empty)
             Modulo.cbUfficioG.SelectedValue = "017100"
             Modulo.tbAnnoProtocolloG.Text = "2026"
+            Chiama(Modulo, "tbAnnoProtocolloG_Validated", Nothing, EventArgs.Empty)
             Modulo.tbNumeroProtocolloG.Text = "9"
+            Chiama(Modulo, "tbNumeroProtocolloG_Validated", Nothing, EventArgs.Empty)
             Modulo.tbCauzioneDisponibile.Text = "10.000,00"
 
             Chiama(Modulo, "CambiaPannello", 1)
