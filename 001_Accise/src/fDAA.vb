@@ -36,8 +36,8 @@ Partial Public Class fDAA
     Private ElencoTabelle As ArrayList
     Private Prodotto As stProdotto
     ''' <summary>
-    ''' This is Nothing until assigned. A List keeps insertion order and allows duplicates, so
-    ''' nothing here stops the same entry appearing twice.
+    ''' Empty until the first import of the shipments file, which replaces it. A List keeps
+    ''' insertion order and allows duplicates, so nothing here stops the same entry appearing twice.
     ''' </summary>
     Private ProdottoTesto As New List(Of cProdottoTesto)
 

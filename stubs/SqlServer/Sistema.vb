@@ -1,3 +1,4 @@
+' Part of the STAND-IN for Microsoft SQL Server (see Server.vb).
 Imports Microsoft.Data.Sqlite
 
 ''' <summary>

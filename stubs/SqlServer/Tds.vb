@@ -1,3 +1,4 @@
+' Part of the STAND-IN for Microsoft SQL Server (see Server.vb).
 Imports System.Globalization
 
 ''' <summary>A TDS token stream as SqlClient reads it (TDS 7.2 and later layouts).</summary>

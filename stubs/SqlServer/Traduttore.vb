@@ -1,3 +1,4 @@
+' Part of the STAND-IN for Microsoft SQL Server (see Server.vb).
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Microsoft.Data.Sqlite
