@@ -114,4 +114,23 @@ Public Class SqlServerTest
         End Using
     End Sub
 
+    <Fact>
+    Public Sub cZoom_TabellaDiCodiciScelta()
+        Dim Db = NuovoDB()
+        Db.ExecuteNonQuery("CREATE TABLE tab07 (codice nvarchar(3) NOT NULL, descrizione nvarchar(50) NOT NULL)")
+        Db.ExecuteNonQuery("INSERT INTO tab07 VALUES (N'C', N'Carico'), (N'S', N'Scarico')")
+        Db.ExecuteNonQuery("CREATE PROCEDURE [dbo].[spxm_tab07Sel] @Codice int AS BEGIN SELECT codice, descrizione FROM tab07 ORDER BY codice; END")
+        Dim Codice As New Windows.Forms.TextBox, Descrizione As New Windows.Forms.TextBox
+        Dim Scelta As Boolean
+        Using New RispostaAutomatica(Dialogo:=Sub(Finestra)
+                                                  Dim Griglia = Finestra.Controls.Find("dgvZoom", True).Cast(Of Windows.Forms.DataGridView).Single
+                                                  Griglia.CurrentCell = Griglia.Rows(1).Cells(0)
+                                                  GetType(fZoom).GetMethod("ValoriScelti", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Finestra, Nothing)
+                                              End Sub)
+            Scelta = New cZoom(Db).Zoom("Tipi di movimentazione", "07", Codice, Descrizione)
+        End Using
+        Assert.True(Scelta)
+        Assert.Equal({"S", "Scarico"}, {Codice.Text, Descrizione.Text})
+    End Sub
+
 End Class
