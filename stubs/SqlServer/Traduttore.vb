@@ -5,8 +5,9 @@ Imports Microsoft.Data.Sqlite
 
 ''' <summary>
 ''' Turns the T-SQL the program sends into SQLite's, only where SQLite does not already accept
-''' it: schema prefixes, N'' literals, ISNULL, @@VERSION, SET options, the sys.objects guards of
-''' DROP, and the SQL Server clauses of CREATE TABLE (IDENTITY, CLUSTERED, ON [PRIMARY], WITH).
+''' it: schema prefixes, N'' literals, ISNULL, TOP, @@VERSION, SET options, and the SQL Server
+''' clauses of CREATE TABLE (IDENTITY, CLUSTERED, ON [PRIMARY], WITH, timestamp). The sys catalog
+''' and IF [NOT] EXISTS are served by Sistema and Esecutore.
 ''' </summary>
 Public Class Traduttore
     Public Const Versione As String = "Microsoft SQL Server 2008 (RTM) - 10.00.1600.22 (X64) Standard Edition (stand-in)"
