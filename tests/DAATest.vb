@@ -90,7 +90,7 @@ Public Class DAATest
             ChiamaConDialogo(Modulo, "btnCercaProdotto_Click", Sub(Finestra)
                                                                    Dim Griglia = Finestra.Controls.Find("dgvZoom", True).Cast(Of DataGridView).Single
                                                                    Griglia.CurrentCell = Griglia.Rows(1).Cells("ProdottoCPA")
-                                                                   Finestra.GetType.GetMethod("ValoriScelti", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Finestra, Nothing)
+                                                                   Chiama(Finestra, "ValoriScelti")
                                                                End Sub, Nothing, EventArgs.Empty)
             Assert.Equal("W300", Modulo.tbProdotto_CPA.Text)
             Assert.Equal("22041011", Modulo.tbProdotto_NC.Text)

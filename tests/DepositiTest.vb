@@ -6,10 +6,6 @@ Imports Accise
 ''' </summary>
 Public Class DepositiTest
 
-    Private Shared Sub Premi(Finestra As Form, Gestore As String)
-        Finestra.GetType.GetMethod(Gestore, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Finestra, {Nothing, EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' A record dialog filled as a user would ("control=value": combos by code, dates as
     ''' dd/MM/yyyy) and confirmed.
@@ -17,17 +13,10 @@ Public Class DepositiTest
     Private Shared Function Compila(ParamArray Campi() As String) As Action(Of Form)
         Return Sub(Finestra)
                    For Each Voce In Campi
-                       Dim Nome = Voce.Split("="c)(0), Valore = Voce.Substring(Nome.Length + 1)
-                       Dim Controllo = Finestra.Controls.Find(Nome, True)(0)
-                       If TypeOf Controllo Is ComboBox Then
-                           CType(Controllo, ComboBox).SelectedValue = Valore
-                       ElseIf TypeOf Controllo Is DateTimePicker Then
-                           CType(Controllo, DateTimePicker).Value = Date.Parse(Valore)
-                       Else
-                           Controllo.Text = Valore
-                       End If
+                       Dim Nome = Voce.Split("="c)(0)
+                       Imposta(Finestra, Nome, Voce.Substring(Nome.Length + 1))
                    Next
-                   Premi(Finestra, "pbConferma_Click")
+                   Chiama(Finestra, "pbConferma_Click", Nothing, EventArgs.Empty)
                End Sub
     End Function
 

@@ -10,22 +10,17 @@ Public Class FlussiTest
 
     Private Shared Function Genera(Modulo As Form, ListaMovimenti As String, Movimento As Object) As String()
         Dim Cartella = CartellaTemporanea()
-        Dim Controllo = Function(Nome As String) CType(Modulo.GetType.GetField("_" & Nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Modulo), Control)
-        Controllo("tbCartellaDestinazione").Text = Cartella
-        Controllo("tbCodiceUA").Text = "AB12"
-        Controllo("tbCodiceFiscale").Text = "01234567890"
-        Controllo("tbSezioneDoganale").Text = "07"
-        Controllo("tbCodiceAccisa").Text = "IT00ABC00001X"
-        Controllo("tbAnnoProtocollo").Text = "2026"
-        Controllo("tbNumProtocollo").Text = "1"
-        Controllo("tbCauzioneDisponibile").Text = "0,00"
+        Imposta(Modulo, "tbCartellaDestinazione", Cartella)
+        Imposta(Modulo, "tbCodiceUA", "AB12")
+        Imposta(Modulo, "tbCodiceFiscale", "01234567890")
+        Imposta(Modulo, "tbSezioneDoganale", "07")
+        Imposta(Modulo, "tbCodiceAccisa", "IT00ABC00001X")
+        Imposta(Modulo, "tbAnnoProtocollo", "2026")
+        Imposta(Modulo, "tbNumProtocollo", "1")
+        Imposta(Modulo, "tbCauzioneDisponibile", "0,00")
         Chiama(Modulo, "CambiaPannello", 1)
         Campo(Of IList)(Modulo, ListaMovimenti).Add(Movimento)
-        For i = 1 To 8
-            Chiama(Modulo, "CambiaPannello", 1)
-        Next
-        Chiama(Modulo, "GeneraFile")
-        Return File.ReadAllLines(Path.Combine(Cartella, Controllo("tbNomeFlusso").Text))
+        Return GeneraFlusso(Modulo, Cartella)
     End Function
 
     <Theory>

@@ -24,16 +24,9 @@ Public Class IntegrazioneModuliTest
     ''' <summary>The parameters of the period, of the register and of the flow.</summary>
     Private Shared Function Parametri(Modulo As Form) As String
         Dim Cartella = CartellaTemporanea()
+        ' The modules differ in a few boxes: those a module lacks are passed over.
         Dim Imposta = Sub(Nome As String, Valore As Object)
-                          Dim c = Modulo.Controls.Find(Nome, True).FirstOrDefault
-                          If c Is Nothing Then Exit Sub
-                          If TypeOf c Is ComboBox Then
-                              CType(c, ComboBox).SelectedValue = Valore
-                          ElseIf TypeOf c Is DateTimePicker Then
-                              CType(c, DateTimePicker).Value = CDate(Valore)
-                          Else
-                              c.Text = CStr(Valore)
-                          End If
+                          If Modulo.Controls.Find(Nome, True).Any Then Moduli.Imposta(Modulo, Nome, Valore)
                       End Sub
         Imposta("tbCartellaDestinazione", Cartella)
         Imposta("tbCodiceUA", "AB12")
@@ -50,14 +43,6 @@ Public Class IntegrazioneModuliTest
         Imposta("dtpDataInizio", #3/1/2026#)
         Imposta("dtpDataFine", #3/31/2026#)
         Return Cartella
-    End Function
-
-    Private Shared Function Genera(Modulo As Form, Cartella As String) As String()
-        For i = 1 To 8
-            Chiama(Modulo, "CambiaPannello", 1)
-        Next
-        Chiama(Modulo, "GeneraFile")
-        Return File.ReadAllLines(Path.Combine(Cartella, Modulo.Controls.Find("tbNomeFlusso", True)(0).Text))
     End Function
 
     ''' <summary>The movements of the sample documents of March: the April one is left out.</summary>
@@ -90,7 +75,7 @@ Public Class IntegrazioneModuliTest
             VerificaMovimenti(Campo(Of List(Of tmpMovimenti))(Modulo, CampoMovimenti))
             Chiama(Modulo, "CalcoloGaranzie", True)
             VerificaGaranzie(Campo(Of List(Of tmpGaranzie))(Modulo, CampoGaranzie))
-            Dim Righe = Genera(Modulo, Cartella)
+            Dim Righe = GeneraFlusso(Modulo, Cartella)
             Assert.Equal(2 + 5 + 3, Righe.Length)
             Assert.StartsWith(TipoFile, Righe(1))
         End Using
@@ -116,7 +101,7 @@ Public Class IntegrazioneModuliTest
             VerificaMovimenti(Movimenti)
             Assert.Equal({1, 2, 3, 4, 5}, Movimenti.Select(Function(m) m.ProgressivoRecord))
             Assert.True(Movimenti.All(Function(m) m.PosizioneFiscale = "004"))
-            Dim Righe = Genera(Modulo, Cartella)
+            Dim Righe = GeneraFlusso(Modulo, Cartella)
             Assert.Equal(2 + 5, Righe.Length)
             Assert.StartsWith("ALCODC", Righe(1))
         End Using
@@ -133,7 +118,7 @@ Public Class IntegrazioneModuliTest
             Dim Gasolio = Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti").Single
             Assert.Equal({"E430", "104", "B"}, {Gasolio.Prodotto_CPA, Gasolio.NumeroDocumento, Gasolio.TipoRecord})
             Assert.Equal({2000D, 1670D, 0.835D}, {Gasolio.Qta_Litri, Gasolio.Qta_KG, Gasolio.DensitaKgLt})
-            Dim Righe = Genera(Modulo, Cartella)
+            Dim Righe = GeneraFlusso(Modulo, Cartella)
             Assert.Equal(3, Righe.Length)
             Assert.StartsWith("OLIMDC", Righe(1))
         End Using
@@ -151,7 +136,7 @@ Public Class IntegrazioneModuliTest
                                                                     Dim Griglia = Finestra.Controls.Find("dgvZoom", True).Cast(Of DataGridView).Single
                                                                     Elencati = Griglia.Rows.Count
                                                                     Griglia.CurrentCell = Griglia.Rows(1).Cells(0)
-                                                                    GetType(Libreria.fZoom).GetMethod("ValoriScelti", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Finestra, Nothing)
+                                                                    Chiama(Finestra, "ValoriScelti")
                                                                 End Sub, Nothing, EventArgs.Empty)
             ' The zoom lists the invoices of the year; the second one is taken with its data.
             Assert.Equal(5, Elencati)

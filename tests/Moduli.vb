@@ -23,21 +23,54 @@ Public Module Moduli
         Return Modulo
     End Function
 
-    Public Function Chiama(Modulo As Object, Metodo As String, ParamArray Argomenti() As Object) As Object
-        Dim Mi = Modulo.GetType.GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+    ''' <summary>A method of the object's class or of a class it inherits, private ones included.</summary>
+    Private Function Metodo(Oggetto As Object, Nome As String) As MethodInfo
+        Dim Tipo = Oggetto.GetType
+        Dim Ris As MethodInfo = Nothing
+        While Ris Is Nothing
+            Ris = Tipo.GetMethod(Nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            Tipo = Tipo.BaseType
+        End While
+        Return Ris
+    End Function
+
+    Public Function Chiama(Modulo As Object, NomeMetodo As String, ParamArray Argomenti() As Object) As Object
         Using New RispostaAutomatica
-            Return Mi.Invoke(Modulo, Argomenti)
+            Return Metodo(Modulo, NomeMetodo).Invoke(Modulo, Argomenti)
         End Using
     End Function
 
     ''' <summary>
     ''' Calls a method that opens a dialog, and fills that dialog as a user would with Compila.
     ''' </summary>
-    Public Function ChiamaConDialogo(Modulo As Object, Metodo As String, Compila As Action(Of Form), ParamArray Argomenti() As Object) As Object
-        Dim Mi = Modulo.GetType.GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+    Public Function ChiamaConDialogo(Modulo As Object, NomeMetodo As String, Compila As Action(Of Form), ParamArray Argomenti() As Object) As Object
         Using New RispostaAutomatica(Dialogo:=Compila)
-            Return Mi.Invoke(Modulo, Argomenti)
+            Return Metodo(Modulo, NomeMetodo).Invoke(Modulo, Argomenti)
         End Using
+    End Function
+
+    ''' <summary>
+    ''' Types a value into a control of the form as a user would: a combo by its code, a date
+    ''' picker by its date, any other control by its text.
+    ''' </summary>
+    Public Sub Imposta(Contenitore As Control, Nome As String, Valore As Object)
+        Dim Controllo = Contenitore.Controls.Find(Nome, True)(0)
+        If TypeOf Controllo Is ComboBox Then
+            CType(Controllo, ComboBox).SelectedValue = Valore
+        ElseIf TypeOf Controllo Is DateTimePicker Then
+            CType(Controllo, DateTimePicker).Value = CDate(Valore)
+        Else
+            Controllo.Text = CStr(Valore)
+        End If
+    End Sub
+
+    ''' <summary>Walks a module's wizard to its last step, generates the flow and reads it back.</summary>
+    Public Function GeneraFlusso(Modulo As Form, Cartella As String) As String()
+        For i = 1 To 8
+            Chiama(Modulo, "CambiaPannello", 1)
+        Next
+        Chiama(Modulo, "GeneraFile")
+        Return File.ReadAllLines(Path.Combine(Cartella, Modulo.Controls.Find("tbNomeFlusso", True)(0).Text))
     End Function
 
     Public Function Campo(Of T)(Modulo As Object, Nome As String) As T

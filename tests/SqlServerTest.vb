@@ -125,7 +125,7 @@ Public Class SqlServerTest
         Using New RispostaAutomatica(Dialogo:=Sub(Finestra)
                                                   Dim Griglia = Finestra.Controls.Find("dgvZoom", True).Cast(Of Windows.Forms.DataGridView).Single
                                                   Griglia.CurrentCell = Griglia.Rows(1).Cells(0)
-                                                  GetType(fZoom).GetMethod("ValoriScelti", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Finestra, Nothing)
+                                                  Chiama(Finestra, "ValoriScelti")
                                               End Sub)
             Scelta = New cZoom(Db).Zoom("Tipi di movimentazione", "07", Codice, Descrizione)
         End Using
