@@ -178,28 +178,18 @@ Public Class Esecutore
 
     ''' <summary>The position of the parenthesis that closes the one at Apertura.</summary>
     Private Shared Function Chiusa(Testo As String, Apertura As Integer) As Integer
-        Dim Livello = 0, Stringa = False
-        For i = Apertura To Testo.Length - 1
-            Dim c = Testo(i)
-            If c = "'"c Then Stringa = Not Stringa
-            If Stringa Then Continue For
-            If c = "("c Then Livello += 1
-            If c = ")"c Then Livello -= 1
-            If Livello = 0 Then Return i
+        For Each p In Traduttore.Livelli(Testo, Apertura)
+            If p.Value = 0 Then Return p.Key
         Next
         Throw New ErroreSql(102, "Incorrect syntax near '('.")
     End Function
 
     Public Shared Function DividiVirgole(Testo As String) As List(Of String)
         Dim Ris As New List(Of String)
-        Dim Livello = 0, Inizio = 0, Stringa = False
-        For i = 0 To Testo.Length - 1
-            Dim c = Testo(i)
-            If c = "'"c Then Stringa = Not Stringa
-            If Stringa Then Continue For
-            If c = "("c Then Livello += 1
-            If c = ")"c Then Livello -= 1
-            If Livello = 0 AndAlso c = ","c Then Ris.Add(Testo.Substring(Inizio, i - Inizio)) : Inizio = i + 1
+        Dim Inizio = 0
+        For Each p In Traduttore.Livelli(Testo).Where(Function(x) x.Value = 0 AndAlso Testo(x.Key) = ","c)
+            Ris.Add(Testo.Substring(Inizio, p.Key - Inizio))
+            Inizio = p.Key + 1
         Next
         Ris.Add(Testo.Substring(Inizio))
         Return Ris.Where(Function(p) p.Trim > "").ToList
@@ -275,13 +265,8 @@ Public Class Esecutore
     ''' </summary>
     Private Function Dichiarazione(Sql As String, Nome As String) As String
         For Each Tabella As Match In Regex.Matches(Sql, "\b(FROM|JOIN)\s+\[?(\w+)\]?", RegexOptions.IgnoreCase)
-            Using Comando = Connessione.CreateCommand
-                Comando.CommandText = "SELECT type FROM pragma_table_info($t) WHERE name = $c COLLATE NOCASE"
-                Comando.Parameters.AddWithValue("$t", Tabella.Groups(2).Value)
-                Comando.Parameters.AddWithValue("$c", Nome)
-                Dim Tipo = Comando.ExecuteScalar
-                If Tipo IsNot Nothing Then Return CStr(Tipo)
-            End Using
+            Dim Tipo = Dichiarata(Tabella.Groups(2).Value, Nome)
+            If Tipo IsNot Nothing Then Return Tipo
         Next
         Return Nothing
     End Function

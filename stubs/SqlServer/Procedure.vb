@@ -68,15 +68,8 @@ Public Class Procedura
         Nome = Catalogo.NomeSemplice(m.Groups(1).Value)
         Dim Resto = m.Groups(5).Value
         ' The parameter list ends at the first AS that stands outside strings and parentheses.
-        Dim Fine = -1, Livello = 0, Stringa = False
-        For i = 0 To Resto.Length - 3
-            Dim c = Resto(i)
-            If c = "'"c Then Stringa = Not Stringa
-            If Stringa Then Continue For
-            If c = "("c Then Livello += 1
-            If c = ")"c Then Livello -= 1
-            If Livello = 0 AndAlso Regex.IsMatch(Resto.Substring(i), "^\sAS\s", Opzioni) Then Fine = i : Exit For
-        Next
+        Dim Fine = Traduttore.Livelli(Resto).Where(Function(p) p.Value = 0 AndAlso Regex.IsMatch(Resto.Substring(p.Key), "^\sAS\s", Opzioni)).
+            Select(Function(p) p.Key).DefaultIfEmpty(-1).First
         If Fine < 0 Then Throw New ErroreSql(156, "Incorrect syntax near the keyword 'AS'.")
         Dim Elenco = Resto.Substring(0, Fine).Trim
         If Elenco.StartsWith("(") AndAlso Elenco.EndsWith(")") Then Elenco = Elenco.Substring(1, Elenco.Length - 2)

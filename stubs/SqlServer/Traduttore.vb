@@ -88,6 +88,22 @@ Public Class Traduttore
     End Function
 
     ''' <summary>
+    ''' Each character of Testo from Inizio that stands outside string literals, with the depth of
+    ''' parentheses after it: where a list item, a clause or a parenthesis ends.
+    ''' </summary>
+    Public Shared Iterator Function Livelli(Testo As String, Optional Inizio As Integer = 0) As IEnumerable(Of KeyValuePair(Of Integer, Integer))
+        Dim Livello = 0, Stringa = False
+        For i = Inizio To Testo.Length - 1
+            Dim c = Testo(i)
+            If c = "'"c Then Stringa = Not Stringa
+            If Stringa Then Continue For
+            If c = "("c Then Livello += 1
+            If c = ")"c Then Livello -= 1
+            Yield New KeyValuePair(Of Integer, Integer)(i, Livello)
+        Next
+    End Function
+
+    ''' <summary>
     ''' The types a query's select list casts its columns to, by result column name: SQLite keeps
     ''' no declared type for an expression, so CAST(x AS decimal(18,2)) AS y is read from the text.
     ''' </summary>
@@ -96,14 +112,11 @@ Public Class Traduttore
         Dim m = Regex.Match(s, "^\s*SELECT\s+(DISTINCT\s+)?(.*)$", Opzioni)
         If Not m.Success Then Return Ris
         Dim Elenco = m.Groups(2).Value
-        Dim Livello = 0, Inizio = 0, Fine = Elenco.Length
+        Dim Inizio = 0, Fine = Elenco.Length
         Dim Colonne As New List(Of String)
-        For i = 0 To Elenco.Length - 1
-            Dim c = Elenco(i)
-            If c = "("c Then Livello += 1
-            If c = ")"c Then Livello -= 1
-            If Livello = 0 AndAlso c = ","c Then Colonne.Add(Elenco.Substring(Inizio, i - Inizio)) : Inizio = i + 1
-            If Livello = 0 AndAlso Regex.IsMatch(Elenco.Substring(i), "^\sFROM\s", Opzioni) Then Fine = i : Exit For
+        For Each p In Livelli(Elenco).Where(Function(x) x.Value = 0)
+            If Elenco(p.Key) = ","c Then Colonne.Add(Elenco.Substring(Inizio, p.Key - Inizio)) : Inizio = p.Key + 1
+            If Regex.IsMatch(Elenco.Substring(p.Key), "^\sFROM\s", Opzioni) Then Fine = p.Key : Exit For
         Next
         Colonne.Add(Elenco.Substring(Inizio, Fine - Inizio))
         For Each Colonna In Colonne
