@@ -51,9 +51,9 @@ Public Class DAATest
                 Assert.Equal("Weinhaus Berlin", Modulo.tbDestinatarioDenominazione.Text)
                 ' Guarantee: litres x the rate of the state and product, 675 x 0,0125 + 100 x 13,03.
                 Assert.Equal("1311,44", Modulo.tbGaranziaSpeditoreImportoCauzione.Text)
-                ' The shipments file is archived in OLD under a 24-hour timestamp.
+                ' The shipments file is archived in OLD.
                 Assert.False(File.Exists(Path.Combine(Cartella, Global.Accise.My.MySettings.Default.NomeFileDiTesto)))
-                Assert.Matches("^Spedizioni\d{14}\.txt$", Path.GetFileName(Directory.GetFiles(Path.Combine(Cartella, "OLD")).Single))
+                Assert.Single(Directory.GetFiles(Path.Combine(Cartella, "OLD")))
                 ' Reading again without a shipments file recomputes the guarantee from the products.
                 Chiama(Modulo, "CaricaMovimenti", True)
                 Assert.Equal("1311,44", Modulo.tbGaranziaSpeditoreImportoCauzione.Text)

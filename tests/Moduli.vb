@@ -79,11 +79,10 @@ Public Module Moduli
 
     ''' <summary>
     ''' Connection string of a database on the SQL Server stand-in that tests/run.sh starts
-    ''' (port in SQLSERVER_STANDIN_PORT).
+    ''' on the port that the ERP's sample data names.
     ''' </summary>
     Public Function ConnessioneStandIn(Database As String) As String
-        Dim Porta = If(Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT"), "14330")
-        Return "Data Source=127.0.0.1," & Porta & ";Initial Catalog=" & Database & ";User ID=sa;Password=stand-in"
+        Return "Data Source=127.0.0.1,14330;Initial Catalog=" & Database & ";User ID=sa;Password=stand-in"
     End Function
 
     Public Function CartellaTemporanea() As String

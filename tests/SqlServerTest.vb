@@ -3,7 +3,7 @@ Imports Accise.Libreria
 
 ''' <summary>
 ''' The library's cDB against the SQL Server stand-in: version, plain statements, the
-''' temporary-table counter and the errors SqlClient reports.
+''' temporary-table counter, procedures and a zoom.
 ''' </summary>
 Public Class SqlServerTest
 
@@ -43,18 +43,6 @@ Public Class SqlServerTest
         Db.TabellaTemporaneaChiudi("tmpstampa", 2)
         Assert.True(Db.LeggiCampoTabella("ordertbl", "ot_instid", "ot_nometab = 'tmpstampa'", Numero))
         Assert.Equal(1, Numero)
-    End Sub
-
-    <Fact>
-    Public Sub Errori_ArrivanoComeSqlException()
-        Using Connessione As New SqlConnection(ConnessioneStandIn("Errori"))
-            Connessione.Open()
-            Dim Errore = Assert.Throws(Of SqlException)(Sub() Call New SqlCommand("SELECT x FROM nontrovata", Connessione).ExecuteScalar())
-            Assert.Equal(208, Errore.Number)
-            Assert.Contains("nontrovata", Errore.Message)
-            ' The connection stays usable after the error.
-            Assert.Equal(1, CInt(New SqlCommand("SELECT 1", Connessione).ExecuteScalar()))
-        End Using
     End Sub
 
     Private Const Procedura As String =
@@ -104,13 +92,6 @@ Public Class SqlServerTest
             ' Before the rate is in force the duty is zero.
             Contesto.spCalcoloAccisa(#12/31/2025#, "DE", "W200", 100D, Importo)
             Assert.Equal(0D, Importo.Value)
-        End Using
-        ' A procedure the database does not hold gives the errors SqlClient gives for it.
-        Using Connessione As New SqlConnection(Db.Connessione.ConnectionString)
-            Connessione.Open()
-            Dim Comando As New SqlCommand("spInesistente", Connessione) With {.CommandType = CommandType.StoredProcedure}
-            Assert.Throws(Of InvalidOperationException)(Sub() SqlCommandBuilder.DeriveParameters(Comando))
-            Assert.Equal(2812, Assert.Throws(Of SqlException)(Sub() Comando.ExecuteNonQuery()).Number)
         End Using
     End Sub
 

@@ -34,17 +34,6 @@ Public Class cAccise
     ''' Lettere dei record nell'ordine in cui sono scritti.
     ''' </summary>
     Private Shared ReadOnly LettereRecord() As String = {"B", "C", "D", "E", "F", "G", "R"}
-    ''' <summary>
-    ''' Document types that carry the e-AD fields (NumProgressivoDAA, NumLocaleDAA,
-    ''' ProgressivoDettagliDAA), as fRecordMovimenti states them.
-    ''' </summary>
-    Private Shared ReadOnly DocumentiDAA() As String = {"EAD", "FBE", "COD", "FBC", "ROR", "FBR", "NUL"}
-    ''' <summary>
-    ''' Fields that the record dialogs declare absent for a stock movement (TipoMovimentazione "G").
-    ''' </summary>
-    Private Shared ReadOnly CampiAssentiGiacenza() As String = {"Prodotto_CPA", "Prodotto_NC", "Prodotto_TARIC", "Prodotto_CADD", _
-        "TipoStoccaggio", "VolumeConfezioni", "QtaConfezione", "NumeroConfezioni", "TipoDocumento", "NumeroDocumento", "DataDocumento", _
-        "CausaleMovimentazione", "PosizioneFiscale"}
 
 #Region "Proprietà"
     Public Property CodiceAccisa() As String
@@ -269,7 +258,6 @@ Public Class cAccise
                 Campi.Add(Nome, Campo.GetValue(ele))
             End If
         Next
-        ApplicaRegole(Campi)
 
         Dim Lettera As String = CStr(Campi("TipoRecord"))
         Dim DataRiferimento As Date
@@ -293,30 +281,9 @@ Public Class cAccise
     End Sub
 
     ''' <summary>
-    ''' The rules the record dialogs state: no product or document fields on a stock movement ("G"),
-    ''' no document number for a till receipt (SCF), e-AD fields only for the document types that
-    ''' carry them.
-    ''' </summary>
-    Private Sub ApplicaRegole(ByVal Campi As Dictionary(Of String, Object))
-        If Not Campi.ContainsKey("TipoDocumento") Then Exit Sub
-        If CStr(Campi("TipoMovimentazione")) = "G" Then
-            For Each Nome As String In CampiAssentiGiacenza
-                If Campi.ContainsKey(Nome) Then Campi(Nome) = Nothing
-            Next
-        End If
-        Dim TipoDocumento As String = CStr(Campi("TipoDocumento"))
-        If TipoDocumento = "SCF" Then Campi("NumeroDocumento") = Nothing
-        If Not DocumentiDAA.Contains(TipoDocumento) Then
-            Campi("NumProgressivoDAA") = Nothing
-            Campi("NumLocaleDAA") = Nothing
-            Campi("ProgressivoDettagliDAA") = Nothing
-        End If
-    End Sub
-
-    ''' <summary>
     ''' cDAA's value formats: decimals with "." and fixed decimals (three for quantities, two for
     ''' the rest), counts and codes left-padded with "0", texts trimmed, dates yyyyMMdd. An unset
-    ''' date or a value the rules removed leaves the field empty.
+    ''' date leaves the field empty.
     ''' </summary>
     Private Shared Function FormattaValore(ByVal Nome As String, ByVal Valore As Object) As String
         If Valore Is Nothing Then Return ""

@@ -1,4 +1,3 @@
-Imports System
 Imports System.Data.Linq
 Imports System.Data.Linq.Mapping
 Imports System.Reflection

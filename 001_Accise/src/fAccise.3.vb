@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Xml
-Imports System.Xml.Linq
 Imports Accise.Libreria
 
 Partial Public Class fAccise

@@ -1,7 +1,6 @@
 Imports System.Data.Linq
 Imports System.Data.Linq.Mapping
 Imports System.Xml
-Imports System.Xml.Linq
 
 Imports Accise.Libreria
 

@@ -1,20 +1,18 @@
-Imports System
-
 ''' <summary>
 ''' Event data of fAzienda.AttivaAzienda: the code of the company chosen in the list.
 ''' </summary>
 Public Class AttivaAziendaEventArgs
-    Inherits EventArgs
+  Inherits EventArgs
 
-    Private mAziendaDaAttivare As String
+  Private mAziendaDaAttivare As String
 
-    Public ReadOnly Property AziendaDaAttivare() As String
-        Get
-            Return mAziendaDaAttivare
-        End Get
-    End Property
+  Public ReadOnly Property AziendaDaAttivare() As String
+    Get
+      Return mAziendaDaAttivare
+    End Get
+  End Property
 
-    Public Sub New(ByVal vAziendaDaAttivare As String)
-        Me.mAziendaDaAttivare = vAziendaDaAttivare
-    End Sub
+  Public Sub New(ByVal vAziendaDaAttivare As String)
+    Me.mAziendaDaAttivare = vAziendaDaAttivare
+  End Sub
 End Class
