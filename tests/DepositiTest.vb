@@ -51,6 +51,7 @@ Public Class DepositiTest
             Assert.Null(Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti"))
             Chiama(Modulo, "RicaricaSituazione")
             Assert.Equal({1000D, 500D}, Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti").Select(Function(m) m.Qta_Litri))
+            Assert.Equal("E430", Modulo.dgMovimenti.Rows(1).Cells("Prodotto_CPA").Value)
             Assert.Equal(2, RigheStampate(Modulo))
         End Using
         ' The parameters typed are saved with the situation and read back.
@@ -123,6 +124,9 @@ Public Class DepositiTest
             Assert.Null(Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC"))
             Chiama(Modulo, "RicaricaSituazione")
             Assert.Equal(3, Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC").Count)
+            Assert.Equal(300D, Modulo.dgMovimenti.Rows(2).Cells("Qta_lt_idrati").Value)
+            Assert.Equal("6.500,00", Modulo.dgGaranzie.Rows(1).Cells("ImportoDisponibile").FormattedValue)
+            Assert.Equal("1410", Modulo.gvMovimentiE.Rows(0).Cells("dgvEImputazioneTributi").Value)
             Assert.Equal({7500D, 6500D}, Campo(Of List(Of tmpGaranzie))(Modulo, "MovimentiF").Select(Function(g) g.ImportoDisponibile))
             Assert.Single(Campo(Of List(Of tmpMovimentoD))(Modulo, "MovimentiD"))
             Assert.Single(Campo(Of List(Of tmpMovimentoE))(Modulo, "MovimentiE"))
@@ -180,6 +184,7 @@ Public Class DepositiTest
             Assert.Null(Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC"))
             Chiama(Modulo, "RicaricaSituazione")
             Assert.Equal({0, 11, 12}, Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC").Select(Function(m) m.ProgressivoRecord))
+            Assert.Equal(12, Modulo.dgMovimenti.Rows(2).Cells("ProgressivoRecord").Value)
             Assert.Single(Campo(Of List(Of tmpMovimentoG))(Modulo, "MovimentiG"))
         End Using
     End Sub

@@ -56,11 +56,16 @@ Public Class fAcciseTest
                 Modulo.tbCauzioneDisponibile.Text = "1.000,00"
 
                 Chiama(Modulo, "CaricaMovimenti", True)
+                ' Once read, the file is moved to OLD: reading again finds no file and adds nothing.
+                Chiama(Modulo, "CaricaMovimenti", True)
+                Assert.False(File.Exists(Path.Combine(Cartella, Global.Accise.My.MySettings.Default.NomeFileDiTesto)))
+                Assert.Single(Directory.GetFiles(Path.Combine(Cartella, "OLD")))
                 Dim Movimenti = Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti")
                 Assert.Equal(3, Movimenti.Count)
                 Assert.Equal({750D, 250D, 100D}, Movimenti.Select(Function(m) m.Qta_Lt_Idrati).ToArray)
                 Assert.Equal("1203", Movimenti(0).Prodotto_CPA)
                 Assert.Equal("LOC1", Movimenti(2).NumLocaleDAA)
+                Assert.Equal(250D, Modulo.dgMovimenti.Rows(1).Cells("Qta_lt_idrati").Value)
 
                 Chiama(Modulo, "CalcoloGaranzie", True)
                 Dim Garanzie = Campo(Of List(Of tmpGaranzie))(Modulo, "Garanzie")
@@ -69,6 +74,7 @@ Public Class fAcciseTest
                 Assert.Equal(900D, Garanzie(0).ImportoDisponibile)
                 Assert.Equal(10D, Garanzie(1).ImportoImpegnato)
                 Assert.Equal(890D, Garanzie(1).ImportoDisponibile)
+                Assert.Equal("890,00", Modulo.dgGaranzie.Rows(1).Cells("ImportoDisponibile").FormattedValue)
 
                 Chiama(Modulo, "PreparaDatiFinali")
                 Assert.Equal("7", Modulo.tbNumeroRecord.Text)

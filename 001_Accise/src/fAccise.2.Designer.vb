@@ -694,6 +694,7 @@ Partial Class fAccise
         Me.dgMovimenti.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgMovimenti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMovimenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataSpedizione, Me.ProgressivoRecord, Me.TipoRecord, Me.TipoRichiesta, Me.Prodotto_CPA, Me.Prodotto_NC, Me.Prodotto_TARIC, Me.Prodotto_CADD, Me.Qta_lt_idrati, Me.TipoStoccaggio, Me.VolumeConfezioni, Me.NumeroConfezioni, Me.TipoDocumento, Me.NumeroDocumento, Me.NumeroDDT, Me.DataDocumento, Me.Cliente, Me.SiglaCEE, Me.AccisaIntestatario, Me.TipoMovimentazione, Me.CausaleMovimentazione, Me.NumProgressivoDAA, Me.NumLocaleDAA, Me.ProgressivoDettagliDAA})
+        Me.BSMovimenti.DataSource = GetType(Accise.tmpMovimenti)
         Me.dgMovimenti.DataSource = Me.BSMovimenti
         Me.dgMovimenti.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgMovimenti.Location = New System.Drawing.Point(0, 95)
@@ -862,6 +863,7 @@ Partial Class fAccise
         Me.dgGaranzie.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgGaranzie.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGaranzie.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataRiferimento, Me.TipoRecordG, Me.TipoRichiestaG, Me.ImportoImpegnato, Me.ImportoSvincolato, Me.ImportoProvvedimentiAccettati, Me.ImportoProvvedimentiScaduti, Me.ImportoDisponibile, Me.CoGarante, Me.Note})
+        Me.BSGaranzie.DataSource = GetType(Accise.tmpGaranzie)
         Me.dgGaranzie.DataSource = Me.BSGaranzie
         Me.dgGaranzie.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgGaranzie.Location = New System.Drawing.Point(0, 27)

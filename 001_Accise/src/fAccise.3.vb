@@ -198,7 +198,7 @@ Partial Public Class fAccise
     ''' Reads the shipments file of the e-AD module (NomeFileDiTesto in the destination folder, 42
     ''' fields separated by ";"): one record-C movement per data row, whose first field is the
     ''' shipment date. Fields: 0 date, 1 CPA, 2 NC, 3 hydrated litres, 6 packs, 9 EU state,
-    ''' 14 alcohol grade, 16 CADD, 17 local e-AD id.
+    ''' 14 alcohol grade, 16 CADD, 17 local e-AD id. Once read, the file is moved to OLD as fDAA does.
     ''' </summary>
     Private Sub CaricaMovimentiDaFileDiTesto()
         Dim NomeFile As String = Path.Combine(tbCartellaDestinazione.Text, My.Settings.NomeFileDiTesto)
@@ -234,6 +234,7 @@ Partial Public Class fAccise
                 End If
             Loop
         End Using
+        fDAA.ArchiviaFileLetto(NomeFile, tbCartellaDestinazione.Text, mApp.Titolo)
     End Sub
 
     Private Function TrovaMovimento(ByVal el As tmpMovimenti) As Boolean

@@ -390,24 +390,7 @@ Partial Public Class fDAA
         Next
 
         '--Sposto nella sottodirectory OLD il file di testo letto.
-        Try
-          Dim NomefileBackup As String = System.IO.Path.GetFileNameWithoutExtension(NomeFile)
-          ' The timestamp is appended to the base name and the extension is always replaced by
-          ' ".txt".
-          NomefileBackup &= Now.ToString("yyyyMMddHHmmss")
-          NomefileBackup &= ".txt"
-
-          ' The file is archived only after all rows have been read, including rows that were
-          ' rejected. File.Copy does not overwrite, so if the archive name already exists the copy
-          ' throws and the source file is not deleted.
-          If Not IO.Directory.Exists(IO.Path.Combine(tbCartellaDestinazione.Text, "OLD")) Then
-            IO.Directory.CreateDirectory(IO.Path.Combine(tbCartellaDestinazione.Text, "OLD"))
-          End If
-          IO.File.Copy(NomeFile, IO.Path.Combine(tbCartellaDestinazione.Text, "OLD", NomefileBackup))
-          IO.File.Delete(NomeFile)
-        Catch ex As Exception
-          Messaggio("Errore durante la copia del file invii. " & ex.Message, mApp.Titolo)
-        End Try
+        ArchiviaFileLetto(NomeFile, tbCartellaDestinazione.Text, mApp.Titolo)
       End If
 
       ' The rate file is read on every call, even when no shipment file was found. In that case
@@ -485,6 +468,30 @@ Partial Public Class fDAA
       Me.tbGaranziaSpeditoreImportoCauzione.Text = Math.Round(ImportoCauzioneForfetaria, 2, MidpointRounding.AwayFromZero).ToString
 
     End If
+  End Sub
+
+  ''' <summary>
+  ''' Moves a text file once read into the OLD subfolder of Cartella, so that each file is read once.
+  ''' </summary>
+  Friend Shared Sub ArchiviaFileLetto(ByVal NomeFile As String, ByVal Cartella As String, ByVal Titolo As String)
+    Try
+      Dim NomefileBackup As String = System.IO.Path.GetFileNameWithoutExtension(NomeFile)
+      ' The timestamp is appended to the base name and the extension is always replaced by
+      ' ".txt".
+      NomefileBackup &= Now.ToString("yyyyMMddHHmmss")
+      NomefileBackup &= ".txt"
+
+      ' The file is archived only after all rows have been read, including rows that were
+      ' rejected. File.Copy does not overwrite, so if the archive name already exists the copy
+      ' throws and the source file is not deleted.
+      If Not IO.Directory.Exists(IO.Path.Combine(Cartella, "OLD")) Then
+        IO.Directory.CreateDirectory(IO.Path.Combine(Cartella, "OLD"))
+      End If
+      IO.File.Copy(NomeFile, IO.Path.Combine(Cartella, "OLD", NomefileBackup))
+      IO.File.Delete(NomeFile)
+    Catch ex As Exception
+      Messaggio("Errore durante la copia del file invii. " & ex.Message, Titolo)
+    End Try
   End Sub
 
 #End Region

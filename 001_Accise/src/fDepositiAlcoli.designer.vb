@@ -697,6 +697,7 @@ Partial Class fDepositiAlcoli
         Me.gvMovimentiG.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.gvMovimentiG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gvMovimentiG.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvGDataRiferimento, Me.dgvGProgressivoRecord, Me.dgvGTipoRecord, Me.dgvGTipoRichiesta, Me.dgvGTipoContrassegni, Me.dgvGTaglioContrassegni, Me.dgvGSerieContrassegni, Me.dgvGLottoDa, Me.dgvGLottoA, Me.dgvGCausaleMovimentazione, Me.dgvGNumeroContrassegni, Me.dgvGNote})
+        Me.BSMovimentoG.DataSource = GetType(Accise.tmpMovimentoG)
         Me.gvMovimentiG.DataSource = Me.BSMovimentoG
         Me.gvMovimentiG.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvMovimentiG.Location = New System.Drawing.Point(0, 95)
@@ -1024,6 +1025,7 @@ Partial Class fDepositiAlcoli
         Me.gvMovimentiE.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle26
         Me.gvMovimentiE.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gvMovimentiE.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvETipoRecord, Me.dgvETipoRichiesta, Me.dgvEAnnoRiferimento, Me.dgvEPeriodoRiferimento, Me.dgvEAccisaDebito, Me.dgvECreditiRiaccrediti, Me.dgvEStorniMerceResa, Me.dgvETotaleAccisa, Me.dgvEImputazioneTributi, Me.DataGridViewTextBoxColumn20})
+        Me.BSMovimentoE.DataSource = GetType(Accise.tmpMovimentoE)
         Me.gvMovimentiE.DataSource = Me.BSMovimentoE
         Me.gvMovimentiE.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvMovimentiE.Location = New System.Drawing.Point(0, 27)
@@ -1261,6 +1263,7 @@ Partial Class fDepositiAlcoli
         Me.gvMovimentiD.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.gvMovimentiD.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gvMovimentiD.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvDTipoRecord, Me.dgvDTipoRichiesta, Me.dgvDAnnoRiferimento, Me.dgvDPeriodoRiferimento, Me.dgvDCodiceUfficio, Me.dgvNumeroProtocollo, Me.dgvDDataProvvedimento, Me.dgvDImportoComplessivo, Me.dgvDImportoScontato, Me.dgvDImputazioneTributi, Me.DataGridViewTextBoxColumn10})
+        Me.BSMovimentoD.DataSource = GetType(Accise.tmpMovimentoD)
         Me.gvMovimentiD.DataSource = Me.BSMovimentoD
         Me.gvMovimentiD.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvMovimentiD.Location = New System.Drawing.Point(0, 27)
@@ -1509,6 +1512,7 @@ Partial Class fDepositiAlcoli
         Me.dgMovimenti.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle11
         Me.dgMovimenti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMovimenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataSpedizione, Me.ProgressivoRecord, Me.TipoRegistro, Me.CodiceUfficio, Me.AnnoProtocollo, Me.NumeroProtocollo, Me.TipoRecord, Me.TipoRichiesta, Me.Prodotto_CPA, Me.Prodotto_NC, Me.Prodotto_TARIC, Me.Prodotto_CADD, Me.Qta_lt_idrati, Me.Qta_Lt_Anidri, Me.Ettogrado, Me.TipoStoccaggio, Me.VolumeConfezioni, Me.NumeroConfezioni, Me.TipoDocumento, Me.NumeroDocumento, Me.NumeroDAS, Me.NumeroDDT, Me.DataDocumento, Me.Cliente, Me.SiglaCEE, Me.AccisaIntestatario, Me.TipoMovimentazione, Me.CausaleMovimentazione, Me.PosizioneFiscale, Me.AccisaErariale, Me.NumProgressivoDAA, Me.NumLocaleDAA, Me.ProgressivoDettagliDAA})
+        Me.BSMovimenti.DataSource = GetType(Accise.tmpMovimenti)
         Me.dgMovimenti.DataSource = Me.BSMovimenti
         Me.dgMovimenti.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgMovimenti.Location = New System.Drawing.Point(0, 95)
@@ -1758,6 +1762,7 @@ Partial Class fDepositiAlcoli
         Me.dgGaranzie.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle13
         Me.dgGaranzie.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGaranzie.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataRiferimento, Me.dgvFTipoRecord, Me.dgvFTipoRichiesta, Me.ImportoImpegnato, Me.ImportoSvincolato, Me.ImportoProvvedimentiAccettati, Me.ImportoProvvedimentiScaduti, Me.ImportoDisponibile, Me.CoGarante, Me.dgvFNote})
+        Me.BSGaranzie.DataSource = GetType(Accise.tmpGaranzie)
         Me.dgGaranzie.DataSource = Me.BSGaranzie
         Me.dgGaranzie.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgGaranzie.Location = New System.Drawing.Point(0, 27)
@@ -2182,6 +2187,7 @@ Partial Class fDepositiAlcoli
         Me.gvMovimentiR.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle19
         Me.gvMovimentiR.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gvMovimentiR.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvRDataRiferimento, Me.dgvRTipoRecord, Me.dgvRTipoRichiesta, Me.dgvRAnnoRiferimento, Me.dgvRPeriodoRiferimento, Me.dgvRMaggiorTributiDovuti, Me.dgvRSanzioneMinima, Me.dgvRPercentualeRiduzione, Me.dgvImportoSanzione, Me.dgvRTassoLegale, Me.dgvRGiorniInteressi, Me.dgvRImportoInteressi, Me.dgvrImputazioneTributi, Me.dgvRNote})
+        Me.BSMovimentoR.DataSource = GetType(Accise.tmpMovimentoR)
         Me.gvMovimentiR.DataSource = Me.BSMovimentoR
         Me.gvMovimentiR.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvMovimentiR.Location = New System.Drawing.Point(0, 27)

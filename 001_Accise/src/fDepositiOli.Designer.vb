@@ -345,6 +345,7 @@ Partial Class fDepositiOli
         Me.dgMovimenti.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.dgMovimenti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMovimenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataSpedizione, Me.ProgressivoRecord, Me.TipoRecord, Me.TipoRichiesta, Me.Prodotto_CPA, Me.Prodotto_NC, Me.Prodotto_TARIC, Me.Prodotto_CADD, Me.Qta_Kg, Me.TipoStoccaggio, Me.QtaConfezione, Me.NumeroConfezioni, Me.TipoDocumento, Me.NumeroDocumento, Me.DataDocumento, Me.SiglaCEE, Me.AccisaIntestatario, Me.TipoMovimentazione, Me.CausaleMovimentazione})
+        Me.BSMovimenti.DataSource = GetType(Accise.tmpMovimentoB)
         Me.dgMovimenti.DataSource = Me.BSMovimenti
         Me.dgMovimenti.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgMovimenti.Location = New System.Drawing.Point(0, 80)

@@ -402,6 +402,7 @@ Partial Class fEsercentiAlcoli
         Me.dgMovimenti.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgMovimenti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMovimenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataSpedizione, Me.ProgressivoRecord, Me.TipoRecord, Me.TipoRichiesta, Me.Prodotto_CPA, Me.Prodotto_NC, Me.Prodotto_TARIC, Me.Prodotto_CADD, Me.Qta_lt_idrati, Me.TipoStoccaggio, Me.VolumeConfezioni, Me.NumeroConfezioni, Me.TipoDocumento, Me.NumeroDocumento, Me.NumeroDDT, Me.DataDocumento, Me.Cliente, Me.SiglaCEE, Me.AccisaIntestatario, Me.TipoMovimentazione, Me.CausaleMovimentazione, Me.PosizioneFiscale, Me.AccisaErariale, Me.NumProgressivoDAA, Me.NumLocaleDAA, Me.ProgressivoDettagliDAA})
+        Me.BSMovimenti.DataSource = GetType(Accise.tmpMovimenti)
         Me.dgMovimenti.DataSource = Me.BSMovimenti
         Me.dgMovimenti.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgMovimenti.Location = New System.Drawing.Point(0, 95)
@@ -1002,6 +1003,7 @@ Partial Class fEsercentiAlcoli
         Me.gvMovimentiG.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.gvMovimentiG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gvMovimentiG.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvGDataRiferimento, Me.dgvGProgressivoRecord, Me.dgvGTipoRecord, Me.dgvGTipoRichiesta, Me.dgvGTipoContrassegni, Me.dgvGTaglioContrassegni, Me.dgvGSerieContrassegni, Me.dgvGLottoDa, Me.dgvGLottoA, Me.dgvGCausaleMovimentazione, Me.dgvGNumeroContrassegni, Me.dgvGNote})
+        Me.BSMovimentoG.DataSource = GetType(Accise.tmpMovimentoG)
         Me.gvMovimentiG.DataSource = Me.BSMovimentoG
         Me.gvMovimentiG.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gvMovimentiG.Location = New System.Drawing.Point(0, 95)
