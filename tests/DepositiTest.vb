@@ -84,10 +84,20 @@ Public Class DepositiTest
             Modulo.tbCauzioneDisponibile.Text = "10.000,00"
 
             Chiama(Modulo, "CambiaPannello", 1)
-            ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoC("100", {}), Nothing, EventArgs.Empty)
+            ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoC("100", {"cbTipoMovimentazione=C", "cbCausaleMovimentazione=03",
+                                                                                     "cbSiglaCEE=DE", "tbAccisaIntestatario=DE00123456789"}), Nothing, EventArgs.Empty)
             ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoC("200", {}), Nothing, EventArgs.Empty)
             ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoC("300", {"cbTipoRegistro=XL", "tbNumProtocollo=7"}), Nothing, EventArgs.Empty)
             Dim MovimentiC = Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC")
+            ' C1 keeps its state and excise code through the other records' dialogs, when reopened,
+            ' and Annulla leaves it as it was, an edited quantity included.
+            Modulo.BSMovimenti.Position = 0
+            ChiamaConDialogo(Modulo, "BNMovimentiModifica_Click", Sub(Finestra) Chiama(Finestra, "pbConferma_Click", Nothing, EventArgs.Empty), Nothing, EventArgs.Empty)
+            ChiamaConDialogo(Modulo, "BNMovimentiModifica_Click", Sub(Finestra)
+                                                                      Imposta(Finestra, "tbQta_Lt_Idrati", "999")
+                                                                      Chiama(Finestra, "pbAnnulla_Click", Nothing, EventArgs.Empty)
+                                                                  End Sub, Nothing, EventArgs.Empty)
+            Assert.Equal({"DE", "DE00123456789", "100"}, {MovimentiC(0).SiglaCEE, MovimentiC(0).AccisaIntestatario, MovimentiC(0).Qta_Lt_Idrati.ToString})
             ' The daily progressive counts within each register: XC 5 gets 1 and 2, XL 7 starts at 1.
             Assert.Equal({1, 2, 1}, MovimentiC.Select(Function(m) m.ProgressivoRecord))
             Assert.Equal({"XC", "XC", "XL"}, MovimentiC.Select(Function(m) m.TipoRegistro))
@@ -108,6 +118,11 @@ Public Class DepositiTest
             Dim Garanzie = Campo(Of List(Of tmpGaranzie))(Modulo, "MovimentiF")
             Assert.Equal({#3/2/2026#, #3/5/2026#}, Garanzie.Select(Function(g) g.DataRiferimento))
             Assert.Equal({7500D, 6500D}, Garanzie.Select(Function(g) g.ImportoDisponibile))
+            ChiamaConDialogo(Modulo, "bniGaranzieModifica_Click", Sub(Finestra)
+                                                                      Imposta(Finestra, "tbImpegnato", "999")
+                                                                      Chiama(Finestra, "pbAnnulla_Click", Nothing, EventArgs.Empty)
+                                                                  End Sub, Nothing, EventArgs.Empty)
+            Assert.Equal({3000D, 1000D}, Garanzie.Select(Function(g) g.ImportoImpegnato))
             Assert.Equal(2, RigheStampate(Modulo))
 
             Chiama(Modulo, "CambiaPannello", 1)

@@ -122,9 +122,9 @@ Public Class fRecordGaranzie
     End Function
 
     Private Sub AnnullaChiudi()
-        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
         mModificato = False
         Chiudi()
+        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
     End Sub
 
     Private Sub Chiudi()

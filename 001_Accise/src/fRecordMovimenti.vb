@@ -24,6 +24,8 @@ Public Class fRecordMovimenti
     Protected oDT As List(Of tmpMovimenti)
     Protected mPosition As Integer
     Protected mModificato As Boolean
+    ' True while fRecordMovimenti_Load binds the record: the events it raises change no record.
+    Private mCaricamento As Boolean
     Public Property TipoFile As String  ' contiene il nome del file da importare all'interno della cartella Impostazioni.csv 
     Private Sub New()
 
@@ -280,6 +282,7 @@ Public Class fRecordMovimenti
     Private Sub fRecordMovimenti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The lists must be bound before the SelectedValue bindings below, so that ValueMember is
         ' already set when the bound codes are applied.
+        mCaricamento = True
         PreparaCombo()
         ' The source is the whole list, and PreparaCampi then chooses the row. Binding to a single
         ' item would make the AddNew in PreparaCampi impossible.
@@ -326,6 +329,7 @@ Public Class fRecordMovimenti
         cbTipoRegistro.DataBindings.Add(New Binding("SelectedValue", BS, "TipoRegistro", True))
         cbUfficioRegistro.DataBindings.Add(New Binding("SelectedValue", BS, "CodiceUfficio", True))
         PreparaCampi()
+        mCaricamento = False
     End Sub
 
 #Region "Gestione Salva Annulla"
@@ -396,11 +400,11 @@ Public Class fRecordMovimenti
 
 
     Private Sub AnnullaChiudi()
-        ' Only an existing row has a snapshot to restore. The -1 case has nothing to roll back
-        ' here.
-        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
         mModificato = False
         Chiudi()
+        ' Only an existing row has a snapshot to restore. The -1 case has nothing to roll back
+        ' here. It is restored after the close, where the bound boxes write their text back.
+        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
     End Sub
 
     Private Sub Chiudi()
@@ -445,9 +449,8 @@ Public Class fRecordMovimenti
             ' every tagged control is enabled.
             AbilitaControlli(Me, TipiRichiesta(cbTipoRichiesta.SelectedIndex).Codice)
             ' Any index other than 1, the placeholder at 0 included, clears the product, quantity,
-            ' storage, movement and tax fields of the current record. This also happens whenever
-            ' the binding moves the selection.
-            If cbTipoRichiesta.SelectedIndex <> 1 Then ' è un movimento ICAD
+            ' storage, movement and tax fields of the current record, except while the dialog loads.
+            If cbTipoRichiesta.SelectedIndex <> 1 AndAlso Not mCaricamento Then ' è un movimento ICAD
                 myRecord = BS.Current
                 If Not (myRecord Is Nothing) Then
                     myRecord.AccisaIntestatario = "" ' la cancellazione di qs elemento deve avvenire prima della cancellazione di SigleCEE
@@ -528,8 +531,9 @@ Public Class fRecordMovimenti
         Dim CausaleScarico As TA21_CausaliMovimentazione
         Dim myRecord As tmpMovimenti
         ' Only codes found in the list that matches the current movement type are looked up. With
-        ' any other type, the intestatario and SiglaCEE fields keep their current state.
-        If Not (cbCausaleMovimentazione.DataSource Is Nothing) Then
+        ' any other type, the intestatario and SiglaCEE fields keep their current state. The events
+        ' raised while the dialog loads are skipped.
+        If Not (cbCausaleMovimentazione.DataSource Is Nothing) AndAlso Not mCaricamento Then
             If cbTipoMovimentazione.SelectedValue.ToString = "C" Then
                 For Each CausaleCarico In CausaliCarico
                     If CausaleCarico.Codice = cbCausaleMovimentazione.SelectedValue.ToString Then

@@ -337,13 +337,13 @@ Public Class fRecordMovimentiB
     End Function
 #End Region
     Private Sub AnnullaChiudi()
+        mModificato = False
+        Chiudi()
         If mPosition > -1 Then
             ' This undoes the InizioModifica started in the constructor. A new record (position
             ' -1) was never started that way.
             oDT(mPosition).AnnullaModifica()
         End If
-        mModificato = False
-        Chiudi()
     End Sub
     Private Sub Chiudi()
         Me.Close()

@@ -172,9 +172,9 @@ Public Class fRecordMovimentiD
         End If
     End Function
     Private Sub AnnullaChiudi()
-        If mPosition > -1 Then oDT.Item(mPosition).AnnullaModifica()
         mModificato = False
         Chiudi()
+        If mPosition > -1 Then oDT.Item(mPosition).AnnullaModifica()
     End Sub
     Private Sub Chiudi()
         Me.Close()

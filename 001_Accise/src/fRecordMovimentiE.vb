@@ -204,13 +204,13 @@ Public Class fRecordMovimentiE
     End Function
 
     Private Sub AnnullaChiudi()
+        mModificato = False
+        Chiudi()
         If mPosition > -1 Then
             ' Rolls back the edit begun in the constructor; a new record has no earlier state to
             ' restore.
             oDT.Item(mPosition).AnnullaModifica()
         End If
-        mModificato = False
-        Chiudi()
 
     End Sub
 

@@ -256,12 +256,12 @@ Public Class fRecordMovimentiG
     End Function
 
     Private Sub AnnullaChiudi()
+        mModificato = False
+        Chiudi()
         ' A new record has no saved state to roll back.
         If mPosition > -1 Then
             oDT(mPosition).AnnullaModifica()
         End If
-        mModificato = False
-        Chiudi()
     End Sub
 
     Private Sub Chiudi()

@@ -210,12 +210,12 @@ Public Class fRecordMovimentiR
     End Function
 
     Private Sub AnnullaChiudi()
+        mModificato = False
+        Chiudi()
         ' Changes are reverted only for an existing record; this step does nothing for a new one.
         If mPosition > -1 Then
             oDT(mPosition).AnnullaModifica()
         End If
-        mModificato = False
-        Chiudi()
     End Sub
 
     Private Sub Chiudi()
