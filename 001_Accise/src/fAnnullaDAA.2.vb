@@ -155,7 +155,7 @@ Partial Public Class fAnnullaDAA
 	End Sub
 
 	''' <summary>
-	''' Both checks always run, so the user sees every missing field in one pass; the result is
+	''' All checks always run, so the user sees every missing field in one pass; the result is
 	''' False if any check fails.
 	''' </summary>
 	Private Function ControlliPreGenerazione() As Boolean
@@ -170,6 +170,12 @@ Partial Public Class fAnnullaDAA
 		' the first entry never counts as a valid reason.
 		If cbMotivoAnnullamento.SelectedIndex < 1 Then
 			Funzioni.Messaggio(String.Format("Il campo '{0}' della scheda '{1}' deve contenere un valore. Generazione del file interrotta.", "Motivo annullamento", "Testata"), "Annullamento DAA")
+			Ritorno = False
+		End If
+
+		Dim ProgressivoSede As Short
+		If Not Short.TryParse(tbProgressivoSede.Text, ProgressivoSede) Then
+			Funzioni.Messaggio(String.Format("Il campo '{0}' deve contenere un valore numerico. Generazione del file interrotta.", "Progressivo sede"), "Annullamento DAA")
 			Ritorno = False
 		End If
 
