@@ -115,7 +115,7 @@ Partial Public Class fCambioDestinazioneDAA
         tbLuogoDestinazioneNumeroCivico.Text = tbDestinatarioNumeroCivico.Text
         ' The language is copied only when one is chosen, so an unset recipient language leaves
         ' the destination's choice as it is.
-        If cbDestinatarioLinguaDescrizioni.SelectedIndex > -1 Then
+        If cbDestinatarioLinguaDescrizioni.SelectedIndex > 0 Then
             cbLuogoDestinazioneLinguaDescrizioni.SelectedValue = cbDestinatarioLinguaDescrizioni.SelectedValue
         End If
     End Sub
