@@ -421,7 +421,7 @@ Partial Public Class fCambioDestinazioneDAA
       Case "ee"
         res = "et"
       Case "el"
-        res = "gr"
+        res = "el"
       Case "lu"
         res = "fr"
       Case "se"
