@@ -34,7 +34,7 @@ Partial Public Class fDAA
                 Linguaggio = "et"
 
             Case "el"
-                Linguaggio = "gr"
+                Linguaggio = "el"
 
             Case "lu"
                 Linguaggio = "fr"
