@@ -467,6 +467,7 @@ Partial Public Class fDAA
             AbilitaCampiProdotto(Prodotto.CPA)
 
         End If
+        f.Dispose()
     End Sub
     Private Sub dgvDettagliDAA_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDettagliDAA.CellContentClick
 
