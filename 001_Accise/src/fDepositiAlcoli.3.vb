@@ -214,7 +214,7 @@ Partial Public Class fDepositiAlcoli
    Private Sub BNMovimentiAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNMovimentiAddNewItem.Click
 
       If cbTipoRegistro.SelectedIndex < 0 Or cbUfficioRegistro.SelectedIndex < 0 _
-                  Or tbAnnoProtocollo.Text = "" Or tbNumProtocollo.Text = "" Then
+                  Or tbAnnoProtocollo.Text = "" Or tbNumProtocollo.Text = "" Or Not Integer.TryParse(tbAnnoProtocollo.Text, Nothing) Then
          Messaggio("Specificare i dati relativi al registro prima di aggiungere un record", mApp.Titolo)
       Else
          If My.Settings.ProponeValoriMovimenti = "S" Then
@@ -258,6 +258,7 @@ Partial Public Class fDepositiAlcoli
       Mov.Icon = Me.Icon
       Mov.TipoFile = "ALCODA"
       Mov.ShowDialog()
+      Mov.Dispose()
       dgMovimenti.Refresh()
 
    End Sub
@@ -471,6 +472,7 @@ Partial Public Class fDepositiAlcoli
       Mov.Text = "Garanzia sulla circolazione"
       Mov.Icon = Me.Icon
       Mov.ShowDialog()
+      Mov.Dispose()
       ' Edits in the dialog can change the amounts, so every balance is worked out again
       ' afterwards.
       RicalcolaGaranzie()
