@@ -29,7 +29,7 @@ Partial Public Class fDepositiAlcoli
         If File.Exists(sdMovimentiC) Then
             File.Delete(sdMovimentiC)
         End If
-        If MovimentiC.Count > 0 Then
+        If MovimentiC IsNot Nothing AndAlso MovimentiC.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiC)
                 ' The True argument writes standalone="yes" in the XML declaration.
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
@@ -55,7 +55,7 @@ Partial Public Class fDepositiAlcoli
         End If
         ' Guarantees file, root element "Garanzie"; one element per row written by
         ' tmpGaranzie.PreparaXML.
-        If MovimentiF.Count > 0 Then
+        If MovimentiF IsNot Nothing AndAlso MovimentiF.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiF)
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
                 sw.WriteStartElement("Garanzie")
@@ -72,7 +72,7 @@ Partial Public Class fDepositiAlcoli
         If File.Exists(sdMovimentiR) Then
             File.Delete(sdMovimentiR)
         End If
-        If MovimentiR.Count > 0 Then
+        If MovimentiR IsNot Nothing AndAlso MovimentiR.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiR)
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
                 sw.WriteStartElement("Ravvedimenti")
@@ -89,7 +89,7 @@ Partial Public Class fDepositiAlcoli
         If File.Exists(sdMovimentiE) Then
             File.Delete(sdMovimentiE)
         End If
-        If MovimentiE.Count > 0 Then
+        If MovimentiE IsNot Nothing AndAlso MovimentiE.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiE)
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
                 sw.WriteStartElement("RiepilogoAccisa")
@@ -106,7 +106,7 @@ Partial Public Class fDepositiAlcoli
         If File.Exists(sdMovimentiD) Then
             File.Delete(sdMovimentiD)
         End If
-        If MovimentiD.Count > 0 Then
+        If MovimentiD IsNot Nothing AndAlso MovimentiD.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiD)
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
                 sw.WriteStartElement("RiepilogoCreditiRiaccrediti")
@@ -123,7 +123,7 @@ Partial Public Class fDepositiAlcoli
         If File.Exists(sdMovimentiG) Then
             File.Delete(sdMovimentiG)
         End If
-        If MovimentiG.Count > 0 Then
+        If MovimentiG IsNot Nothing AndAlso MovimentiG.Count > 0 Then
             Using sw As XmlWriter = XmlWriter.Create(sdMovimentiG)
                 sw.WriteStartDocument(True) ' Scrive il tag di apertura 
                 sw.WriteStartElement("Contrassegni")
@@ -355,7 +355,7 @@ Partial Public Class fDepositiAlcoli
     Private Sub cbUfficioRegistro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbUfficioRegistro.SelectedIndexChanged
         ' A string comparison with "" that is true for any non-empty value. Edits are stored only
         ' in the entry for the register type currently selected.
-        If cbUfficioRegistro.SelectedValue.ToString > "" Then
+        If cbUfficioRegistro.SelectedValue IsNot Nothing AndAlso cbUfficioRegistro.SelectedValue.ToString > "" Then
             If DatiRegistri Is Nothing = False Then
                 For Each reg As DatiRegistro In DatiRegistri
                     If reg.TipoRegistro = cbTipoRegistro.SelectedValue.ToString Then
@@ -368,14 +368,15 @@ Partial Public Class fDepositiAlcoli
 
     ''' <summary>
     ''' Runs after tbAnnoProtocollo_Validating has turned an empty box into "0", so an empty year is
-    ''' stored as 0. Convert.ToInt32 throws on any text that is not a whole number.
+    ''' stored as 0. Text that is not a whole number is not stored.
     ''' </summary>
     Private Sub tbAnnoProtocollo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAnnoProtocollo.Validated
         If tbAnnoProtocollo.Text > "" Then
             If DatiRegistri Is Nothing = False Then
                 For Each reg As DatiRegistro In DatiRegistri
                     If reg.TipoRegistro = cbTipoRegistro.SelectedValue.ToString Then
-                        reg.AnnoProtocollo = Convert.ToInt32(tbAnnoProtocollo.Text)
+                        Dim anno As Integer
+                        If Integer.TryParse(tbAnnoProtocollo.Text, anno) Then reg.AnnoProtocollo = anno
                     End If
                 Next
             End If
@@ -435,7 +436,8 @@ Partial Public Class fDepositiAlcoli
             If DatiRegistri Is Nothing = False Then
                 For Each reg As DatiRegistro In DatiRegistri
                     If reg.TipoRegistro = "XG" Then
-                        reg.AnnoProtocollo = Convert.ToInt32(tbAnnoProtocolloG.Text)
+                        Dim anno As Integer
+                        If Integer.TryParse(tbAnnoProtocolloG.Text, anno) Then reg.AnnoProtocollo = anno
                     End If
                 Next
             End If
