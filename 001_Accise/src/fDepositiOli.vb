@@ -97,7 +97,7 @@ Public Class fDepositiOli
                 btnNuovo.Enabled = False
                 btnApri.Enabled = False
                 btnSalva.Enabled = True
-                btnRileggi.Enabled = False
+                btnRileggi.Enabled = mApp.IntegratoConBusiness
                 btnStampa.Enabled = False
                 ' Generating the file is allowed only when the application is activated.
                 If mApp.Attivata Then
@@ -610,7 +610,9 @@ Public Class fDepositiOli
         If tbCauzioneDisponibile.Text = "" Then
             tbCauzioneDisponibile.Text = "0,00"
         Else
-            tbCauzioneDisponibile.Text = Convert.ToDecimal(tbCauzioneDisponibile.Text).ToString("N2")
+            Dim Valore As Decimal = 0D
+            Decimal.TryParse(tbCauzioneDisponibile.Text, Valore)
+            tbCauzioneDisponibile.Text = Valore.ToString("N2")
         End If
     End Sub
     Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
@@ -629,7 +631,7 @@ Public Class fDepositiOli
         Dim wFileConfig As String = System.IO.Path.Combine(mApp.CartellaXML, "tmpMovimentiB.xml")
         SalvaParametri()
         If File.Exists(wFileConfig) Then File.Delete(wFileConfig)
-        If Movimenti.Count > 0 Then
+        If Movimenti IsNot Nothing AndAlso Movimenti.Count > 0 Then
             Using wWriter As XmlWriter = System.Xml.XmlWriter.Create(wFileConfig)
                 wWriter.WriteStartDocument(True)
                 wWriter.WriteStartElement("Movimenti")
@@ -831,6 +833,10 @@ Public Class fDepositiOli
     ''' A new guarantee is dated today and edited at the last index.
     ''' </summary>
     Private Sub BNGaranzieAggiungi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNGaranzieAggiungi.Click
+        If Garanzie Is Nothing Then
+            Garanzie = New List(Of tmpGaranzie)
+            PreparaGrigliaGaranzie()
+        End If
         Garanzie.Add(New tmpGaranzie(DateTime.Today))
         BSGaranzie.ResetBindings(False)
         VisuaRecordGaranzie(Garanzie.Count - 1)
