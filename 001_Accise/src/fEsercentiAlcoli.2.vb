@@ -204,6 +204,8 @@ Partial Public Class fEsercentiAlcoli
             vFormAzienda.StartPosition = FormStartPosition.CenterScreen
             AddHandler vFormAzienda.AttivaAzienda, AddressOf AttivaAzienda
             vFormAzienda.ShowDialog()
+            RemoveHandler vFormAzienda.AttivaAzienda, AddressOf AttivaAzienda
+            vFormAzienda.Dispose()
         Else
             Me.mApp.ImpostaAzienda(Me.mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If
