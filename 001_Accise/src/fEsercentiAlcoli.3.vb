@@ -180,7 +180,7 @@ Partial Public Class fEsercentiAlcoli
 
     End Sub
     ''' <summary>
-    ''' Both movement lists must be non-null here, because Count is read on each.
+    ''' A movement list that is Nothing is treated as empty, so no file is written for it.
     ''' </summary>
     Private Sub SalvaSituazione()
         Dim f1 As String = IO.Path.Combine(mApp.CartellaXML, "tmpMovimentiC.xml")
@@ -194,7 +194,7 @@ Partial Public Class fEsercentiAlcoli
 
         ' File dei movimenti
         If IO.File.Exists(f1) Then IO.File.Delete(f1)
-        If MovimentiC.Count > 0 Then
+        If MovimentiC IsNot Nothing AndAlso MovimentiC.Count > 0 Then
             xw = Xml.XmlWriter.Create(f1)
             Using xw
                 With xw
@@ -213,7 +213,7 @@ Partial Public Class fEsercentiAlcoli
         End If
         ' File dei contrassegni
         If IO.File.Exists(f2) Then IO.File.Delete(f2)
-        If MovimentiG.Count > 0 Then
+        If MovimentiG IsNot Nothing AndAlso MovimentiG.Count > 0 Then
             xw2 = Xml.XmlWriter.Create(f2)
             Using xw2
                 With xw2
@@ -364,6 +364,7 @@ Partial Public Class fEsercentiAlcoli
             w.Titolo = "Ravvedimento"
         End If
         w.ShowDialog()
+        w.Dispose()
 
     End Sub
     Private Sub CaricaMovimenti(ByVal Rileggi As Boolean)
@@ -512,6 +513,7 @@ Partial Public Class fEsercentiAlcoli
         w.Icon = Icon
         w.TipoFile = "ALCODC"
         w.ShowDialog()
+        w.Dispose()
         dgMovimenti.Refresh()
     End Sub
 End Class
