@@ -191,7 +191,7 @@ Partial Public Class fEsercentiAlcoli
     ''' </summary>
     Private Sub cbUfficioRegistro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbUfficioRegistro.SelectedIndexChanged
 
-        If cbUfficioRegistro.SelectedValue.ToString > "" Then
+        If cbUfficioRegistro.SelectedValue IsNot Nothing AndAlso cbUfficioRegistro.SelectedValue.ToString > "" Then
             If Not DatiRegistri Is Nothing Then
                 For Each r As DatiRegistro In DatiRegistri
                     If r.TipoRegistro = cbTipoRegistro.SelectedValue.ToString Then
