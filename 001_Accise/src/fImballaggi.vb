@@ -200,6 +200,9 @@ Public Class fImballaggi
                 End If
                 Dim r As DataGridViewRow
                 r = TrovaRigaGriglia(dgvTabella, CType(txtProgressivo.Text, Integer))
+                If r Is dgvTabella.RowTemplate Then
+                    r = dgvTabella.Rows(dgvTabella.Rows.Add())
+                End If
 
                 With r
                     .Cells(0).Value = txtProgressivo.Text
