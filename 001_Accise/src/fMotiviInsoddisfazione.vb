@@ -182,6 +182,7 @@ Public Class fMotiviInsoddisfazione
                     dgvTabella.Rows(indiceRiga).Cells(0).Value = txtProgressivo.Text
                 End If
                 riga = TrovaRigaGriglia(dgvTabella, CInt(txtProgressivo.Text))
+                If riga Is dgvTabella.RowTemplate Then riga = dgvTabella.Rows(dgvTabella.Rows.Add())
                 With riga
                     .Cells(0).Value = txtProgressivo.Text
                     .Cells("CodiceMotivo").Value = CType(cbCodiceMotivoInsoddisfazione.SelectedItem, TAXX_CodiceDescrizione).Codice
