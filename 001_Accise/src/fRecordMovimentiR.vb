@@ -212,9 +212,12 @@ Public Class fRecordMovimentiR
     Private Sub AnnullaChiudi()
         mModificato = False
         Chiudi()
-        ' Changes are reverted only for an existing record; this step does nothing for a new one.
+        ' Changes are reverted for an existing record; for a new one the pending added record is
+        ' removed.
         If mPosition > -1 Then
             oDT(mPosition).AnnullaModifica()
+        Else
+            BS.CancelEdit()
         End If
     End Sub
 
