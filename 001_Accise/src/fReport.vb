@@ -163,11 +163,12 @@ Public Class fReport
             ' sent to all four reports.
             rv.LocalReport.SetParameters(_Parameters)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, _Titolo, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
         End Try
 
-        ' Outside the Try, so it still runs when the setup above throws, showing whatever report
-        ' and parameters were applied so far.
+        ' Outside the Try; reached only when the setup above completed, so the report shown has
+        ' its data source and parameters applied.
         rv.RefreshReport()
 
     End Sub
