@@ -294,6 +294,7 @@ Partial Public Class fRicDAA
             fa.StartPosition = FormStartPosition.CenterScreen
             AddHandler fa.AttivaAzienda, New Accise.Aziende.fAzienda.AttivaAziendaEventHandler(AddressOf AttivaAzienda)
             fa.ShowDialog()
+            fa.Dispose()
         Else
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If
