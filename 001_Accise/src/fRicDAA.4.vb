@@ -204,6 +204,7 @@ Partial Public Class fRicDAA
             ' The row takes back whatever list the dialog holds after closing, however it was
             ' closed.
             dgvDettagliNotaRicevimento.Rows(e.RowIndex).Cells("MotiviInsoddisfazione").Value = fMI.MotiviInsoddisfazione
+            fMI.Dispose()
         End If
     End Sub
     Private Sub dgvDettagliNotaRicevimento_RowHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvDettagliNotaRicevimento.RowHeaderMouseClick
