@@ -118,6 +118,7 @@ Public Class tmpMovimenti
     Private __AccisaErariale As Decimal
     Private __SezioneRegistro As String
     Private __Descrizione As String
+    Private __DenominazioneOrigine As String
     Private __NumProgressivoDAA As Integer
     Private __NumLocaleDAA As String
     Private __ProgressivoDettagliDAA As Integer
@@ -1103,6 +1104,7 @@ Public Class tmpMovimenti
         __NumeroProtocollo = _NumeroProtocollo
         __SezioneRegistro = _SezioneRegistro
         __Descrizione = _Descrizione
+        __DenominazioneOrigine = _DenominazioneOrigine
         __NumProgressivoDAA = _NumProgressivoDAA
         __NumLocaleDAA = _NumLocaleDAA
         __ProgressivoDettagliDAA = _ProgressivoDettagliDAA
@@ -1165,6 +1167,7 @@ Public Class tmpMovimenti
         _NumeroProtocollo = __NumeroProtocollo
         _SezioneRegistro = __SezioneRegistro
         _Descrizione = __Descrizione
+        _DenominazioneOrigine = __DenominazioneOrigine
         _NumProgressivoDAA = __NumProgressivoDAA
         _NumLocaleDAA = __NumLocaleDAA
         _ProgressivoDettagliDAA = __ProgressivoDettagliDAA
