@@ -617,6 +617,11 @@ Public Class tmpMovimentoB
         tm_numdoc = Convert.ToInt32(xl.Attribute("tm_numdoc").Value)
         mm_riga = Convert.ToInt32(xl.Attribute("mm_riga").Value)
         mm_codart = xl.Attribute("mm_codart").Value
+        ' The register and protocol attributes are optional, so elements without them still load.
+        TipoRegistro = CType(xl.Attribute("TipoRegistro"), String)
+        CodiceUfficio = CType(xl.Attribute("CodiceUfficio"), String)
+        If xl.Attribute("AnnoProtocollo") IsNot Nothing Then AnnoProtocollo = Convert.ToInt32(xl.Attribute("AnnoProtocollo").Value)
+        NumeroProtocollo = CType(xl.Attribute("NumeroProtocollo"), String)
 
         ' The linked-DAA attributes are optional, so elements without them still load. If any one
         ' of the three is missing or unparsable, all three fall back to defaults, including any
@@ -744,6 +749,10 @@ Public Class tmpMovimentoB
             NodoXML.SetAttributeValue("tm_numdoc", _tm_numdoc.ToString)
             NodoXML.SetAttributeValue("mm_riga", _mm_riga.ToString)
             NodoXML.SetAttributeValue("mm_codart", _mm_codart)
+            NodoXML.SetAttributeValue("TipoRegistro", _TipoRegistro)
+            NodoXML.SetAttributeValue("CodiceUfficio", _CodiceUfficio)
+            NodoXML.SetAttributeValue("AnnoProtocollo", _AnnoProtocollo.ToString)
+            NodoXML.SetAttributeValue("NumeroProtocollo", _NumeroProtocollo)
             NodoXML.SetAttributeValue("NumProgressivoDAA", _NumProgressivoDAA.ToString)
             NodoXML.SetAttributeValue("NumLocaleDAA", _NumLocaleDAA)
             NodoXML.SetAttributeValue("ProgressivoDettagliDAA", _ProgressivoDettagliDAA.ToString)
@@ -850,6 +859,10 @@ Public Class tmpMovimentoB
     Private __CausaleMovimentazione As String
     Private __PosizioneFiscale As String
     Private __Note As String
+    Private __TipoRegistro As String
+    Private __CodiceUfficio As String
+    Private __AnnoProtocollo As Integer
+    Private __NumeroProtocollo As String
 
     Private __tm_conto As Integer
     Private __tm_tipork As String
@@ -896,6 +909,10 @@ Public Class tmpMovimentoB
         Me.__CausaleMovimentazione = _CausaleMovimentazione
         Me.__PosizioneFiscale = _PosizioneFiscale
         Me.__Note = _Note
+        Me.__TipoRegistro = _TipoRegistro
+        Me.__CodiceUfficio = _CodiceUfficio
+        Me.__AnnoProtocollo = _AnnoProtocollo
+        Me.__NumeroProtocollo = _NumeroProtocollo
 
         Me.__tm_conto = _tm_conto
         Me.__an_descr1 = _an_descr1
@@ -942,6 +959,10 @@ Public Class tmpMovimentoB
         Me._CausaleMovimentazione = Me.__CausaleMovimentazione
         Me._PosizioneFiscale = Me.__PosizioneFiscale
         Me._Note = Me.__Note
+        Me._TipoRegistro = Me.__TipoRegistro
+        Me._CodiceUfficio = Me.__CodiceUfficio
+        Me._AnnoProtocollo = Me.__AnnoProtocollo
+        Me._NumeroProtocollo = Me.__NumeroProtocollo
 
         Me._tm_conto = Me.__tm_conto
         Me._an_descr1 = Me.__an_descr1
