@@ -247,8 +247,7 @@ Public Class cApplicazione
     End Sub
 
     ''' <summary>
-    ''' Requires ImpostaAzienda to have run first, because the connection string is taken from
-    ''' mAzienda.
+    ''' Requires the integrated mode, because the company record is read through mDBArcproc.
     ''' </summary>
     Public Sub ImpostaAziendaParallela(ByVal vServer As String, ByVal vAzienda As String, ByVal vAzzeraDB As Boolean)
         If Not mDBAziendaParallela Is Nothing Then
@@ -258,7 +257,8 @@ Public Class cApplicazione
             End If
         End If
 
-        mDBAziendaParallela = New cDB(mAzienda.StringaConnessioneADO, False, vAzzeraDB)
+        Dim oAziendaParallela As cAzienda = cAzienda.Leggi(vAzienda, mDBArcproc)
+        mDBAziendaParallela = New cDB(oAziendaParallela.StringaConnessioneADO, False, vAzzeraDB)
 
         RaiseEvent DBCambiato(Me, New EventArgs)
     End Sub
