@@ -189,7 +189,7 @@ Public Class cAzienda
         arParam(3).Direction = ParameterDirection.Input
 
 
-        If oDB.SalvaRecord("spComuniUpd", arParam) Then
+        If oDB.SalvaRecord("spAziendeUpd", arParam) Then
 
         End If
 
