@@ -159,6 +159,9 @@ Public Class cBusiness
                     ' For a machine installation the values sit in the BUSINESS subkey below the
                     ' main key.
                     regbmac = regbus.OpenSubKey("BUSINESS")
+                    If regbmac Is Nothing Then
+                        mTipoInstallazione = eTipoInstallazione.NonIstallato
+                    End If
                 End If
             End If
         End If
@@ -176,6 +179,8 @@ Public Class cBusiness
             Me.mCartellaReport = regbmac.GetValue("RptDir")
             Me.mConnessioneArcproc = regbmac.GetValue("PrcAdoConnect")
         End If
+        If regbmac IsNot Nothing Then regbmac.Close()
+        If regbus IsNot Nothing Then regbus.Close()
         If Me.mTipoInstallazione = eTipoInstallazione.NonIstallato Then
             'Leggo la configurazione dal file di testo nella directory di Business
             Dim files() As String
