@@ -6,7 +6,7 @@ Public Class cComuni
     Inherits cTabella
     Public Sub New(ByVal vCN As SqlClient.SqlConnection)
         Me.ChiavePrimaria.Add(New Libreria.CampoTabella("IdComune", SqlDbType.Int))
-        Me.NomeTabella = "Aziende"
+        Me.NomeTabella = "Comuni"
         Me.ImpostaParametriSelect()
         Me.ImpostaParametriInsert()
         Me.ImpostaParametriUpdate()
