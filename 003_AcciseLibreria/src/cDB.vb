@@ -76,8 +76,8 @@ Public Class cDB
 
     If ((mNomeDbSQL > "") AndAlso (mNomeServerSQL > "")) Then
       mConnessione = New SqlConnection("Data Source=" & mNomeServerSQL & ";Initial Catalog=" & mNomeDbSQL & ";Integrated Security=True")
+      LeggeVersione()
     End If
-    LeggeVersione()
   End Sub
 
   Public Property NomeServerSQL() As String
@@ -116,7 +116,7 @@ Public Class cDB
       Return mDbPrincipale
     End Get
     Set(ByVal Value As Boolean)
-      mDbPrincipale = False
+      mDbPrincipale = Value
     End Set
   End Property
 
@@ -598,8 +598,16 @@ Public Class cDB
         Return SqlDbType.VarChar
       Case 241
         Return SqlDbType.Xml
+      Case 40
+        Return SqlDbType.Date
+      Case 41
+        Return SqlDbType.Time
+      Case 42
+        Return SqlDbType.DateTime2
+      Case 43
+        Return SqlDbType.DateTimeOffset
       Case Else
-        Return Nothing
+        Return SqlDbType.Variant
     End Select
   End Function
 
