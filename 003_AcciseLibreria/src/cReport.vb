@@ -173,13 +173,17 @@ Public Class cReport
         mMargineSuperiore = 350
     End Sub
     Public Sub Dispose() Implements System.IDisposable.Dispose
-        If bReportAperto Then
+        If rpt IsNot Nothing Then
             rpt.Close()
             rpt.Dispose()
         End If
     End Sub
     Private Sub PreparaReport(ByVal NomeReportCompleto As String)
         Try
+            If rpt IsNot Nothing Then
+                rpt.Close()
+                rpt.Dispose()
+            End If
             rpt = New ReportDocument
             rptCI = New ConnectionInfo
             rptCI.DatabaseName = mNomeDatabaseSQL
@@ -257,7 +261,7 @@ Public Class cReport
                         If formula.Name = pair.Key Then
                             Select Case formula.ValueType
                                 Case CrystalDecisions.Shared.FieldValueType.StringField
-                                    formula.Text = "'" + pair.Value + "'"
+                                    formula.Text = "'" + pair.Value.Replace("'", "''") + "'"
                                 Case CrystalDecisions.Shared.FieldValueType.NumberField
                                     formula.Text = pair.Value
                                 Case Else
@@ -276,8 +280,9 @@ Public Class cReport
         Dim NomeReportCompleto As String = Funzioni.ComponiNomeReport(mCartellaReport, mNomeReport)
         If NomeReportCompleto > "" Then
             PreparaReport(NomeReportCompleto)
-            Dim F As New fReport(rpt, mDescrizioneReport)
-            F.ShowDialog()
+            Using F As New fReport(rpt, mDescrizioneReport)
+                F.ShowDialog()
+            End Using
         End If
     End Sub
     Public Sub Stampa()
