@@ -45,6 +45,7 @@ Public Class cStored
     '(questo metodo viene svolto per semplicit di utilizzo della stored da interfaccia e sar compito successivo verificare se sia o meno
     'attivo il dbms)
     Private Sub PreparaStored()
+        Dim bApertaQui As Boolean = (mCN.State = ConnectionState.Closed)
         Try
             If mCN.State = ConnectionState.Closed Then mCN.Open()
             cmd = New SqlCommand
@@ -59,11 +60,13 @@ Public Class cStored
             SqlCommandBuilder.DeriveParameters(cmd)
         Catch ex As SqlException
             MessageBox.Show(ex.Message, My.Application.Info.ProductName)
+            Throw
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.ProductName)
+            Throw
         Finally
-            ' The connection is closed here even if the caller had it open beforehand.
-            mCN.Close()
+            ' The connection is closed here only if it was opened here.
+            If bApertaQui Then mCN.Close()
         End Try
     End Sub
 
@@ -114,6 +117,7 @@ Public Class cStored
     Public Function LeggeRecord(ByRef rw As DataRow) As Boolean
         Dim tb As DataTable
         tb = New DataTable(NomeStored)
+        Dim bApertaQui As Boolean = (mCN.State = ConnectionState.Closed)
         Try
             If mCN.State = ConnectionState.Closed Then mCN.Open()
             Dim adp As SqlDataAdapter
@@ -124,8 +128,8 @@ Public Class cStored
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.ProductName)
         Finally
-            ' This always closes the connection, even during a transaction.
-            mCN.Close()
+            ' This closes the connection only if it was opened here.
+            If bApertaQui Then mCN.Close()
         End Try
 
         If tb.Rows.Count > 0 Then
@@ -148,6 +152,7 @@ Public Class cStored
     Public Function LeggeTabella() As DataTable
         Dim tb As DataTable
         tb = New DataTable(NomeStored)
+        Dim bApertaQui As Boolean = (mCN.State = ConnectionState.Closed)
         Try
             If mCN.State = ConnectionState.Closed Then mCN.Open()
             Dim adp As SqlDataAdapter
@@ -158,7 +163,7 @@ Public Class cStored
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.ProductName)
         Finally
-            mCN.Close()
+            If bApertaQui Then mCN.Close()
         End Try
 
         ' The table is returned in every case, empty when there are no rows or the read failed.
