@@ -279,7 +279,8 @@ Public MustInherit Class cTabella
         End If
       Case DialogResult.No
         If haChiaveAggiornamento Then
-          ' Ignore tells the caller the row is left as it is.
+          ' The local changes are abandoned and the row is dropped; Ignore tells the caller so.
+          vDT.Rows.Remove(vRW)
           risOpFin = DialogResult.Ignore
         Else
           Dim dtTmp As New DataTable("Comuni")
