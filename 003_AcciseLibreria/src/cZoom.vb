@@ -31,6 +31,7 @@ Public Class cZoom
             txtDescrizione.Text = F.Descrizione
             RetDialog = True
         End If
+        F.Dispose()
 
         Return RetDialog
     End Function
@@ -49,6 +50,7 @@ Public Class cZoom
             txtDescrizione.Text = F.Descrizione
             RetDialog = True
         End If
+        F.Dispose()
 
         Return RetDialog
     End Function
@@ -93,6 +95,7 @@ Public Class cZoom
 
             RetDialog = True
         End If
+        F.Dispose()
 
         Return RetDialog
     End Function
@@ -130,6 +133,7 @@ Public Class cZoom
 
             RetDialog = True
         End If
+        F.Dispose()
 
         Return RetDialog
     End Function
@@ -168,6 +172,7 @@ Public Class cZoom
 
             RetDialog = True
         End If
+        F.Dispose()
 
         Return RetDialog
     End Function
