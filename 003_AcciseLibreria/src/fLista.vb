@@ -173,15 +173,15 @@ Public Class fLista
         ' that edit before saving.
         BS.RemoveCurrent()
         BS.EndEdit()
-        ' The loop ends only on OK, No, Cancel or None. Yes means try the save again, so
-        ' ChiamaSalva is called until it returns one of the others.
+        ' The loop ends on any result except Yes. Yes means try the save again, so
+        ' ChiamaSalva is called until it returns something else.
         While Not fineSalva
             Select Case ChiamaSalva()
-                Case DialogResult.OK
+                Case DialogResult.OK, DialogResult.Ignore
                     fineSalva = True
                 Case DialogResult.Yes
                     'Continua a provare
-                Case DialogResult.No
+                Case DialogResult.No, DialogResult.Abort
                     fineSalva = True
                     EliminaSi = False
                     ' RejectChanges acts on the whole of mDT. It brings back the deleted row and
@@ -190,7 +190,7 @@ Public Class fLista
                     BS.Position = PosAttuale
                 ' Unlike No, the table's pending changes are kept here. Only the grid position
                 ' goes back to where it was before the delete.
-                Case DialogResult.Cancel
+                Case DialogResult.Cancel, DialogResult.Retry
                     fineSalva = True
                     EliminaSi = False
                     BS.Position = PosAttuale
