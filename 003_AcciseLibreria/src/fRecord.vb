@@ -117,6 +117,7 @@ Public Class fRecord
 
     'Associa gli eventi esterni
     '(al posto di Handles e' stato usato AddHandler per poterlo facilmente rimuovere)
+    AddHandler oDT.TableNewRow, AddressOf RigaAggiunta
     AddHandler oDT.ColumnChanged, AddressOf CampoModificato
     'Disabilita i campi che fanno parte della chiave primaria
     For Each oColumn As DataColumn In oDT.PrimaryKey
@@ -204,8 +205,8 @@ Public Class fRecord
     Else
       Inserimento = False
     End If
-    ' Only OK, Yes, No, Cancel, Ignore and None are handled; any other result, including the base
-    ' Abort, loops back to ChiamaSalva, so children must override it.
+    ' Only OK, Yes, No, Cancel, Ignore, Abort and None are handled; any other result loops back to
+    ' ChiamaSalva. The base Abort keeps the form open, so children must override it.
     While Not Esito
       Select Case ChiamaSalva()
         Case Windows.Forms.DialogResult.OK
@@ -216,6 +217,9 @@ Public Class fRecord
           Esito = True
           DaChiudere = False
         Case Windows.Forms.DialogResult.Cancel
+          Esito = True
+          DaChiudere = False
+        Case Windows.Forms.DialogResult.Abort
           Esito = True
           DaChiudere = False
         Case Windows.Forms.DialogResult.Ignore
@@ -245,7 +249,7 @@ Public Class fRecord
   ''' </summary>
   Protected Overridable Sub FormattaCheckBox(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
     ' Only "0" gives Unchecked; any other text, empty included, gives Checked.
-    If e.DesiredType Is GetType(String) Then
+    If e.DesiredType Is GetType(CheckState) Then
       If CStr(e.Value) = "0" Then
         e.Value = CheckState.Unchecked
       Else
