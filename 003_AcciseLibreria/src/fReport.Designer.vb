@@ -8,6 +8,9 @@ Partial Class fReport
     If disposing AndAlso components IsNot Nothing Then
       components.Dispose()
     End If
+    If disposing AndAlso rptTabella IsNot Nothing Then
+      rptTabella.Dispose()
+    End If
     MyBase.Dispose(disposing)
   End Sub
 
