@@ -202,8 +202,8 @@ Public Class fZoom
             Else
                 ' These names exist only when PreparaCampi built the default two columns. Campi is
                 ' left unchanged in this branch.
-                mCodice = dgvZoom.CurrentRow.Cells("Codice").Value
-                mDescrizione = dgvZoom.CurrentRow.Cells("Descrizione").Value
+                mCodice = If(DBNull.Value.Equals(dgvZoom.CurrentRow.Cells("Codice").Value), "", dgvZoom.CurrentRow.Cells("Codice").Value)
+                mDescrizione = If(DBNull.Value.Equals(dgvZoom.CurrentRow.Cells("Descrizione").Value), "", dgvZoom.CurrentRow.Cells("Descrizione").Value)
             End If
 
             ' Setting DialogResult closes the form when it was shown with ShowDialog.
