@@ -23,7 +23,12 @@ Public Class fZoomClienti : Inherits fZoom
     Protected Overrides Sub CercaRecord()
         MyBase.CercaRecord()
         If tbRicerca1.Text > "" Then
-            mView.RowFilter = "an_conto=" & tbRicerca1.Text
+            Dim vCodice As Long
+            If Long.TryParse(tbRicerca1.Text, vCodice) Then
+                mView.RowFilter = "an_conto=" & tbRicerca1.Text
+            Else
+                mView.RowFilter = "Convert(an_conto, 'System.String')='" & tbRicerca1.Text.Replace("'", "''") & "'"
+            End If
         ElseIf tbRicerca2.Text > "" Then
             ' Single quotes are doubled so that a name containing an apostrophe stays inside the
             ' LIKE literal.
