@@ -38,7 +38,12 @@ Public Class fZoomDocumenti : Inherits fZoom
     Protected Overrides Sub CercaRecord()
         MyBase.CercaRecord()
         If tbRicerca1.Text > "" Then
-            mView.RowFilter = "tm_conto=" & tbRicerca1.Text
+            Dim vCodice As Long
+            If Long.TryParse(tbRicerca1.Text, vCodice) Then
+                mView.RowFilter = "tm_conto=" & tbRicerca1.Text
+            Else
+                mView.RowFilter = "Convert(tm_conto, 'System.String')='" & tbRicerca1.Text.Replace("'", "''") & "'"
+            End If
         Else
             mView.RowFilter = ""
         End If
