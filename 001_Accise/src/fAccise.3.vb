@@ -271,7 +271,7 @@ Partial Public Class fAccise
 
     Private Sub BNMovimentiAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNMovimentiAddNewItem.Click
         If cbTipoRegistro.SelectedIndex < 0 Or cbUfficioRegistro.SelectedIndex < 0 _
-                    Or tbAnnoProtocollo.Text = "" Or tbNumProtocollo.Text = "" Then
+                    Or tbAnnoProtocollo.Text = "" Or tbNumProtocollo.Text = "" Or Not Integer.TryParse(tbAnnoProtocollo.Text, Nothing) Then
             Messaggio("Specificare i dati relativi al registro prima di aggiungere un record", mApp.Titolo)
         Else
             If My.Settings.ProponeValoriMovimenti = "S" Then

@@ -89,10 +89,9 @@ Partial Public Class fDepositiAlcoli
     Private Sub BNGAggiungi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNGAggiungi.Click
         ' Index 0 is the placeholder with an empty code, so an index below 1 means no office has
         ' been chosen.
-        If Me.cbUfficioG.SelectedIndex < 1 Or Me.tbAnnoProtocolloG.Text = "" Or Me.tbNumeroProtocolloG.Text = "" Then
+        If Me.cbUfficioG.SelectedIndex < 1 Or Me.tbAnnoProtocolloG.Text = "" Or Me.tbNumeroProtocolloG.Text = "" Or Not Integer.TryParse(Me.tbAnnoProtocolloG.Text, Nothing) Then
             Funzioni.Messaggio("Specificare i dati relativi al registro prima di aggiungere un record", mApp.Titolo)
         Else
-            ' CInt throws if the year text is not a number. Only empty text is checked above.
             MovimentiG.Add(New tmpMovimentoG(Date.Today, Me.cbUfficioG.SelectedValue.ToString, CInt(Me.tbAnnoProtocolloG.Text), Me.tbNumeroProtocolloG.Text))
             BSMovimentoG.ResetBindings(False)
             VisuaRecordContrassegni(MovimentiG.Count - 1)
