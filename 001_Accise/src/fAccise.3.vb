@@ -140,7 +140,9 @@ Partial Public Class fAccise
         If tbCauzioneDisponibile.Text = "" Then
             tbCauzioneDisponibile.Text = "0,00"
         Else
-            tbCauzioneDisponibile.Text = Convert.ToDecimal(tbCauzioneDisponibile.Text).ToString("N2")
+            Dim Valore As Decimal = 0D
+            Decimal.TryParse(tbCauzioneDisponibile.Text, Valore)
+            tbCauzioneDisponibile.Text = Valore.ToString("N2")
         End If
     End Sub
 

@@ -435,7 +435,9 @@ Partial Public Class fDepositiAlcoli
             ' N2 rounds to two decimals and adds group separators. Under a culture that uses the
             ' comma for decimals, "1234,5" becomes "1.234,50". SalvaParametri reads this text back
             ' with CDec.
-            Me.tbCauzioneDisponibile.Text = CDec(Me.tbCauzioneDisponibile.Text).ToString("N2")
+            Dim Valore As Decimal = 0D
+            Decimal.TryParse(Me.tbCauzioneDisponibile.Text, Valore)
+            Me.tbCauzioneDisponibile.Text = Valore.ToString("N2")
         End If
     End Sub
 

@@ -150,7 +150,9 @@ Partial Public Class fEsercentiAlcoli
         Else
             ' This parses and formats with the current culture. With a comma decimal separator,
             ' "1234,5" becomes "1.234,50".
-            tbCauzioneDisponibile.Text = Convert.ToDecimal(tbCauzioneDisponibile.Text).ToString("N2")
+            Dim Valore As Decimal = 0D
+            Decimal.TryParse(tbCauzioneDisponibile.Text, Valore)
+            tbCauzioneDisponibile.Text = Valore.ToString("N2")
         End If
     End Sub
     Private Sub GeneraFile()
