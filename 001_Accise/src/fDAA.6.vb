@@ -501,7 +501,7 @@ Partial Public Class fDAA
     tbLuogoDestinazioneNumeroCivico.Text = tbDestinatarioNumeroCivico.Text
     ' The language is copied only when the consignee has one selected. Otherwise the delivery
     ' place keeps its own.
-    If cbDestinatarioLinguaDescrizioni.SelectedIndex > -1 Then
+    If cbDestinatarioLinguaDescrizioni.SelectedIndex > 0 Then
       cbLuogoDestinazioneLinguaDescrizioni.SelectedValue = cbDestinatarioLinguaDescrizioni.SelectedValue
     End If
   End Sub
