@@ -137,7 +137,9 @@ Partial Public Class fCambioDestinazioneDAA
                     dgvTrasporto.Rows(NuovaRiga).Cells(0).Value = tbTrasportoProgressivo.Text
                 End If
 
-                With TrovaRigaGriglia(dgvTrasporto, tbTrasportoProgressivo.Text)
+                Dim Riga As DataGridViewRow = TrovaRigaGriglia(dgvTrasporto, tbTrasportoProgressivo.Text)
+                If Riga Is dgvTrasporto.RowTemplate Then Riga = dgvTrasporto.Rows(dgvTrasporto.Rows.Add())
+                With Riga
                     .Cells(0).Value = tbTrasportoProgressivo.Text
 
                     ' Unità di trasporto
