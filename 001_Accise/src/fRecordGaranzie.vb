@@ -124,7 +124,8 @@ Public Class fRecordGaranzie
     Private Sub AnnullaChiudi()
         mModificato = False
         Chiudi()
-        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
+        ' A new record (position -1) is removed from the list again.
+        If mPosition > -1 Then oDT(mPosition).AnnullaModifica() Else BS.CancelEdit()
     End Sub
 
     Private Sub Chiudi()

@@ -402,9 +402,9 @@ Public Class fRecordMovimenti
     Private Sub AnnullaChiudi()
         mModificato = False
         Chiudi()
-        ' Only an existing row has a snapshot to restore. The -1 case has nothing to roll back
-        ' here. It is restored after the close, where the bound boxes write their text back.
-        If mPosition > -1 Then oDT(mPosition).AnnullaModifica()
+        ' An existing row is restored after the close, where the bound boxes write their text back.
+        ' A new row (position -1) is removed from the list again.
+        If mPosition > -1 Then oDT(mPosition).AnnullaModifica() Else BS.CancelEdit()
     End Sub
 
     Private Sub Chiudi()

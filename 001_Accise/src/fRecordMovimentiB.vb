@@ -341,8 +341,10 @@ Public Class fRecordMovimentiB
         Chiudi()
         If mPosition > -1 Then
             ' This undoes the InizioModifica started in the constructor. A new record (position
-            ' -1) was never started that way.
+            ' -1) was never started that way, so it is removed from the list again.
             oDT(mPosition).AnnullaModifica()
+        Else
+            BS.CancelEdit()
         End If
     End Sub
     Private Sub Chiudi()

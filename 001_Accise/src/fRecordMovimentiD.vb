@@ -174,7 +174,8 @@ Public Class fRecordMovimentiD
     Private Sub AnnullaChiudi()
         mModificato = False
         Chiudi()
-        If mPosition > -1 Then oDT.Item(mPosition).AnnullaModifica()
+        ' A new record (position -1) is removed from the list again.
+        If mPosition > -1 Then oDT.Item(mPosition).AnnullaModifica() Else BS.CancelEdit()
     End Sub
     Private Sub Chiudi()
         Me.Close()

@@ -208,8 +208,10 @@ Public Class fRecordMovimentiE
         Chiudi()
         If mPosition > -1 Then
             ' Rolls back the edit begun in the constructor; a new record has no earlier state to
-            ' restore.
+            ' restore, so it is removed from the list again.
             oDT.Item(mPosition).AnnullaModifica()
+        Else
+            BS.CancelEdit()
         End If
 
     End Sub

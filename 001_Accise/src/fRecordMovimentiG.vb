@@ -258,9 +258,11 @@ Public Class fRecordMovimentiG
     Private Sub AnnullaChiudi()
         mModificato = False
         Chiudi()
-        ' A new record has no saved state to roll back.
+        ' A new record has no saved state to roll back, so it is removed from the list again.
         If mPosition > -1 Then
             oDT(mPosition).AnnullaModifica()
+        Else
+            BS.CancelEdit()
         End If
     End Sub
 
