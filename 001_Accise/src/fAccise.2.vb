@@ -289,6 +289,7 @@ Partial Public Class fAccise
             frmAzienda.StartPosition = FormStartPosition.CenterScreen
             AddHandler frmAzienda.AttivaAzienda, AddressOf AttivaAzienda
             frmAzienda.ShowDialog()
+            frmAzienda.Dispose()
         Else
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If

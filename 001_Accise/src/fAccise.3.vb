@@ -323,6 +323,7 @@ Partial Public Class fAccise
         Mov.Icon = Me.Icon
         Mov.TipoFile = "ALCOAV"
         Mov.ShowDialog()
+        Mov.Dispose()
         dgMovimenti.Refresh()
     End Sub
 
@@ -378,6 +379,7 @@ Partial Public Class fAccise
         Mov.Text = "Garanzia sulla circolazione"
         Mov.Icon = Me.Icon
         Mov.ShowDialog()
+        Mov.Dispose()
         RicalcolaGaranzie()
         dgGaranzie.Refresh()
     End Sub
@@ -559,6 +561,7 @@ Partial Public Class fAccise
             fRep.Titolo = "Garanzia sulla circolazione"
         End If
         fRep.ShowDialog()
+        fRep.Dispose()
     End Sub
 
 #End Region

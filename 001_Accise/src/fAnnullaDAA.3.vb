@@ -86,6 +86,7 @@ Partial Public Class fAnnullaDAA
             zFormAziende.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
             AddHandler zFormAziende.AttivaAzienda, AddressOf AttivaAzienda
             zFormAziende.ShowDialog()
+            zFormAziende.Dispose()
         Else
             ' A saved company is opened directly, without asking the user.
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)

@@ -200,6 +200,7 @@ Partial Public Class fCambioDestinazioneDAA
       f.StartPosition = FormStartPosition.CenterScreen
       AddHandler f.AttivaAzienda, AddressOf AttivaAzienda
       f.ShowDialog()
+      f.Dispose()
     Else
       mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
     End If

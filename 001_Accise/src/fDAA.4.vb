@@ -317,6 +317,7 @@ Partial Public Class fDAA
             fair1.StartPosition = FormStartPosition.CenterScreen
             AddHandler fair1.AttivaAzienda, AddressOf AttivaAzienda
             fair1.ShowDialog()
+            fair1.Dispose()
         Else
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If

@@ -478,6 +478,7 @@ Partial Public Class fDAA
             f.Imballaggi = CType(dgvDettagliDAA.Rows(e.RowIndex).Cells("Imballaggi").Value, List(Of cImballaggi))
             f.ShowDialog(Me)
             dgvDettagliDAA.Rows(e.RowIndex).Cells("Imballaggi").Value = f.Imballaggi
+            f.Dispose()
         End If
 
 

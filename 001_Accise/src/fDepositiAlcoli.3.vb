@@ -30,6 +30,7 @@ Partial Public Class fDepositiAlcoli
          Azi.StartPosition = FormStartPosition.CenterScreen
          AddHandler Azi.AttivaAzienda, AddressOf AttivaAzienda
          Azi.ShowDialog()
+         Azi.Dispose()
       Else
          mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
       End If
@@ -531,6 +532,7 @@ Partial Public Class fDepositiAlcoli
       Mov.Text = "Ravvedimento"
       Mov.Icon = Me.Icon
       Mov.ShowDialog()
+      Mov.Dispose()
       gvMovimentiR.Refresh()
 
    End Sub
@@ -584,6 +586,7 @@ Partial Public Class fDepositiAlcoli
       Mov.Text = "Riepilogo dell'accisa"
       Mov.Icon = Me.Icon
       Mov.ShowDialog()
+      Mov.Dispose()
       gvMovimentiE.Refresh()
 
    End Sub

@@ -48,6 +48,7 @@ Partial Public Class fDepositiAlcoli
         FR.Text = "Riepilogo crediti e riaccrediti"
         FR.Icon = Me.Icon
         FR.ShowDialog()
+        FR.Dispose()
         gvMovimentiD.Refresh()
     End Sub
 #End Region
@@ -107,6 +108,7 @@ Partial Public Class fDepositiAlcoli
         FR.Text = "Movimentazione contrassegni di stato"
         FR.Icon = Me.Icon
         FR.ShowDialog()
+        FR.Dispose()
         gvMovimentiG.Refresh()
     End Sub
 #End Region

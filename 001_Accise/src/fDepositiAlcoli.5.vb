@@ -327,6 +327,7 @@ Partial Public Class fDepositiAlcoli
             fRep.Titolo = "Ravvedimento"
         End If
         fRep.ShowDialog()
+        fRep.Dispose()
     End Sub
 
     ''' <summary>

@@ -227,6 +227,7 @@ Public Class fDepositiOli
             FormAziende.StartPosition = FormStartPosition.CenterScreen
             AddHandler FormAziende.AttivaAzienda, AddressOf AttivaAzienda
             FormAziende.ShowDialog()
+            FormAziende.Dispose()
         Else
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If
@@ -566,6 +567,7 @@ Public Class fDepositiOli
         wForm.Text = "Movimentazione prodotti energetici"
         wForm.Icon = Me.Icon
         wForm.ShowDialog()
+        wForm.Dispose()
         dgMovimenti.Refresh()
     End Sub
     Private Sub VisuaRecordGaranzie(ByVal Posizione As Integer)
@@ -573,6 +575,7 @@ Public Class fDepositiOli
         wForm.Text = "Garanzia sulla circolazione"
         wForm.Icon = Me.Icon
         wForm.ShowDialog()
+        wForm.Dispose()
         ' Balances are recomputed after every guarantee edit, because each row depends on all the
         ' rows before it.
         RicalcolaGaranzie()
@@ -823,6 +826,7 @@ Public Class fDepositiOli
         End If
 
         Carta.ShowDialog()
+        Carta.Dispose()
     End Sub
 
     Private Sub bniGaranzieModifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bniGaranzieModifica.Click

@@ -159,6 +159,7 @@ Partial Public Class fEsercentiAlcoli
         fE.Text = "Movimentazione contrassegni di stato"
         fE.Icon = Me.Icon
         fE.ShowDialog()
+        fE.Dispose()
         gvMovimentiG.Refresh()
     End Sub
 

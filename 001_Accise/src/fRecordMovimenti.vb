@@ -631,6 +631,7 @@ Public Class fRecordMovimenti
             myTmp.Prodotto_TARIC = myForm.ProdottoTARIC
             myTmp.Prodotto_CADD = myForm.ProdottoCADD
         End If
+        myForm.Dispose()
 
     End Sub
 
