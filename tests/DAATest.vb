@@ -49,6 +49,8 @@ Public Class DAATest
                 Assert.Equal(900, CType(Righe(0).Cells("Imballaggi").Value, List(Of cImballaggi)).Single.NumeroImballaggi)
                 Assert.Equal({"AB123CD", "XY456ZW"}, Modulo.dgvTrasporto.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("IdentificativoUnitaTrasporto").Value)))
                 Assert.Equal("Weinhaus Berlin", Modulo.tbDestinatarioDenominazione.Text)
+                ' A consignee's state gives the language of its descriptions: Greece (EL) writes Greek.
+                Assert.Equal("el", Chiama(Modulo, "DaStatoAlingua", "EL"))
                 ' Guarantee: litres x the rate of the state and product, 675 x 0,0125 + 100 x 13,03.
                 Assert.Equal("1311,44", Modulo.tbGaranziaSpeditoreImportoCauzione.Text)
                 ' The shipments file is archived in OLD.

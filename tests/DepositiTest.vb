@@ -45,6 +45,9 @@ Public Class DepositiTest
             Assert.Equal({1, 2}, Movimenti.Select(Function(m) m.ProgressivoRecord))
             Assert.Equal({"E430", "E430"}, Movimenti.Select(Function(m) m.Prodotto_CPA))
             Assert.Equal(500D, Movimenti(1).Qta_Litri)
+            With Movimenti(0)
+                .TipoRegistro = "XC" : .CodiceUfficio = "001100" : .AnnoProtocollo = 2026 : .NumeroProtocollo = "5"
+            End With
 
             Chiama(Modulo, "SalvaSituazione")
             Chiama(Modulo, "btnNuovo_Click", Nothing, EventArgs.Empty)
@@ -52,7 +55,23 @@ Public Class DepositiTest
             Chiama(Modulo, "RicaricaSituazione")
             Assert.Equal({1000D, 500D}, Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti").Select(Function(m) m.Qta_Litri))
             Assert.Equal("E430", Modulo.dgMovimenti.Rows(1).Cells("Prodotto_CPA").Value)
+            ' The register data of a movement is saved with it.
+            Assert.Equal({"XC", "001100", "2026", "5"}, Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti").Select(Function(m) {m.TipoRegistro, m.CodiceUfficio, m.AnnoProtocollo.ToString, m.NumeroProtocollo}).First)
             Assert.Equal(2, RigheStampate(Modulo))
+
+            ' The header step takes a guarantee before any is computed.
+            Chiama(Modulo, "CambiaPannello", 1)
+            ChiamaConDialogo(Modulo, "BNGaranzieAggiungi_Click", Compila("dtpDataRiferimento=02/03/2026", "cbTipoRichiesta=I", "tbImpegnato=300"), Nothing, EventArgs.Empty)
+            Assert.Equal(1700D, Campo(Of List(Of tmpGaranzie))(Modulo, "Garanzie").Single.ImportoDisponibile)
+            ' Saving after Nuovo writes no movements, so none are read back.
+            Chiama(Modulo, "btnNuovo_Click", Nothing, EventArgs.Empty)
+            Chiama(Modulo, "SalvaSituazione")
+            Chiama(Modulo, "RicaricaSituazione")
+            Assert.Null(Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti"))
+            ' A deposit typed as a lone comma reads as none.
+            Modulo.tbCauzioneDisponibile.Text = ","
+            Chiama(Modulo, "tbCauzioneDisponibile_Validating", Nothing, New System.ComponentModel.CancelEventArgs)
+            Assert.Equal("0,00", Modulo.tbCauzioneDisponibile.Text)
         End Using
         ' The parameters typed are saved with the situation and read back.
         Using Modulo = ApriModulo(Of fDepositiOli)(2)
@@ -147,6 +166,11 @@ Public Class DepositiTest
             Assert.Single(Campo(Of List(Of tmpMovimentoE))(Modulo, "MovimentiE"))
             Assert.Single(Campo(Of List(Of tmpMovimentoG))(Modulo, "MovimentiG"))
             Assert.Single(Campo(Of List(Of tmpMovimentoR))(Modulo, "MovimentiR"))
+            ' Saving after Nuovo writes no movements, so none are read back.
+            Chiama(Modulo, "btnNuovo_Click", Nothing, EventArgs.Empty)
+            Chiama(Modulo, "SalvaSituazione")
+            Chiama(Modulo, "RicaricaSituazione")
+            Assert.Null(Campo(Of List(Of tmpMovimenti))(Modulo, "MovimentiC"))
         End Using
         ' Each register keeps its own office, year and number: choosing one shows its data.
         Using Modulo = ApriModulo(Of fDepositiAlcoli)(3)
