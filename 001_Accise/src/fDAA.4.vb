@@ -285,7 +285,7 @@ Partial Public Class fDAA
     End Sub
 
     Private Sub fDAA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim fair1 As fAzienda
+        Dim FormAzienda As fAzienda
         ' The startup form is hidden once the main form is loading.
         mFormAvvio.Hide()
 
@@ -313,11 +313,11 @@ Partial Public Class fDAA
         ' With no saved company the user must pick one. AttivaAzienda is attached before
         ' ShowDialog because the event is raised while the modal dialog is open.
         If My.Settings.Azienda = "" Then
-            fair1 = New fAzienda(mApp)
-            fair1.StartPosition = FormStartPosition.CenterScreen
-            AddHandler fair1.AttivaAzienda, AddressOf AttivaAzienda
-            fair1.ShowDialog()
-            fair1.Dispose()
+            FormAzienda = New fAzienda(mApp)
+            FormAzienda.StartPosition = FormStartPosition.CenterScreen
+            AddHandler FormAzienda.AttivaAzienda, AddressOf AttivaAzienda
+            FormAzienda.ShowDialog()
+            FormAzienda.Dispose()
         Else
             mApp.ImpostaAzienda(mApp.NomeServerSQL, My.Settings.Azienda, My.Settings.AzzeraDB)
         End If
