@@ -597,13 +597,13 @@ Public Class fDepositiOli
     Private Sub RicalcolaGaranzie()
         Garanzie.Sort()
         BSGaranzie.ResetBindings(False)
-        Dim AntiquotaDisponibile As Decimal = Convert.ToDecimal(tbCauzioneDisponibile.Text)
+        Dim Cauzione As Decimal = Convert.ToDecimal(tbCauzioneDisponibile.Text)
         For Each Garanzia As tmpGaranzie In Garanzie
-            AntiquotaDisponibile += Garanzia.ImportoSvincolato
-            AntiquotaDisponibile -= Garanzia.ImportoImpegnato
-            AntiquotaDisponibile += Garanzia.ImportoProvvedimentiScaduti
-            AntiquotaDisponibile -= Garanzia.ImportoProvvedimentiAccettati
-            Garanzia.ImportoDisponibile = AntiquotaDisponibile
+            Cauzione += Garanzia.ImportoSvincolato
+            Cauzione -= Garanzia.ImportoImpegnato
+            Cauzione += Garanzia.ImportoProvvedimentiScaduti
+            Cauzione -= Garanzia.ImportoProvvedimentiAccettati
+            Garanzia.ImportoDisponibile = Cauzione
         Next
     End Sub
     ''' <summary>
