@@ -255,6 +255,17 @@ Public Class fZoom
     Protected Overridable Sub CercaRecord()
 
     End Sub
+
+    ''' <summary>
+    ''' Row filter of a numeric code column on the code typed. A number filters by value; any other
+    ''' text is compared, quoted, with the code as text, so it matches no row instead of making the
+    ''' filter expression invalid.
+    ''' </summary>
+    Protected Function FiltroCodice(ByVal Colonna As String, ByVal Testo As String) As String
+        Dim vCodice As Long
+        If Long.TryParse(Testo, vCodice) Then Return Colonna & "=" & Testo
+        Return "Convert(" & Colonna & ", 'System.String')='" & Testo.Replace("'", "''") & "'"
+    End Function
 #End Region
 
 #End Region

@@ -23,12 +23,7 @@ Public Class fZoomClienti : Inherits fZoom
     Protected Overrides Sub CercaRecord()
         MyBase.CercaRecord()
         If tbRicerca1.Text > "" Then
-            Dim vCodice As Long
-            If Long.TryParse(tbRicerca1.Text, vCodice) Then
-                mView.RowFilter = "an_conto=" & tbRicerca1.Text
-            Else
-                mView.RowFilter = "Convert(an_conto, 'System.String')='" & tbRicerca1.Text.Replace("'", "''") & "'"
-            End If
+            mView.RowFilter = FiltroCodice("an_conto", tbRicerca1.Text)
         ElseIf tbRicerca2.Text > "" Then
             ' Single quotes are doubled so that a name containing an apostrophe stays inside the
             ' LIKE literal.

@@ -38,12 +38,7 @@ Public Class fZoomDocumenti : Inherits fZoom
     Protected Overrides Sub CercaRecord()
         MyBase.CercaRecord()
         If tbRicerca1.Text > "" Then
-            Dim vCodice As Long
-            If Long.TryParse(tbRicerca1.Text, vCodice) Then
-                mView.RowFilter = "tm_conto=" & tbRicerca1.Text
-            Else
-                mView.RowFilter = "Convert(tm_conto, 'System.String')='" & tbRicerca1.Text.Replace("'", "''") & "'"
-            End If
+            mView.RowFilter = FiltroCodice("tm_conto", tbRicerca1.Text)
         Else
             mView.RowFilter = ""
         End If
