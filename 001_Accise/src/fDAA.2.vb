@@ -300,10 +300,13 @@ Partial Public Class fDAA
                   ' is not part of the key, so the merged line keeps the first row's state.
                   If Not ProdottoTrovato AndAlso Prodotto.IdProdotto = allColumn(1) & allColumn(2) & allColumn(16) & allColumn(14) Then
                     ' Numbers are parsed with the current culture, so the decimal separator in the
-                    ' file must match it. A parse failure drops the row through the Catch.
+                    ' file must match it. A parse failure drops the row through the Catch, before
+                    ' any of the three sums has changed.
+                    Dim Litri As Decimal = Convert.ToDecimal(allColumn(3))
+                    Dim Peso As Decimal = Convert.ToDecimal(allColumn(41))
                     Prodotto.NumeroConfezioni += Convert.ToInt32(allColumn(6))
-                    Prodotto.LitriIdrati += Convert.ToDecimal(allColumn(3))
-                    Prodotto.PesoLordo += Convert.ToDecimal(allColumn(41))
+                    Prodotto.LitriIdrati += Litri
+                    Prodotto.PesoLordo += Peso
                     ProdottoTrovato = True
                   End If
                 Next
