@@ -1077,6 +1077,8 @@ Public Class cDAA
             AccodaDettaglioDAA(Riga, ele, 1)
         Catch ex As Exception
             Libreria.Funzioni.Errore(ex, System.Reflection.MethodBase.GetCurrentMethod)
+            ' ScriviFile writes no cut line: it reports the failure.
+            Throw
         End Try
         Return Riga.ToString
     End Function
@@ -1220,6 +1222,7 @@ Public Class cDAA
             End If
         Catch ex As Exception
             Libreria.Funzioni.Errore(ex, System.Reflection.MethodBase.GetCurrentMethod)
+            Throw
         End Try
 
     End Sub
