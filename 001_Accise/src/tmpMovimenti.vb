@@ -638,7 +638,7 @@ Public Class tmpMovimenti
         'DataSpedizione, TipoRegistro, CodiceUfficio, AnnoProtocollo, NumeroProtocollo, ProgressivoRecord, TipoRecord, TipoRichiesta, prodotto_cpa, prodotto_nc, prodotto_taric, prodotto_cadd, TipoStoccaggio, VolumeConfezioni, NumeroConfezioni, _
         'TipoDocumento, NumeroDocumento, DataDocumento, SiglaCEE, AccisaIntestatario, TipoMovimentazione, CausaleMovimentazione, Note, tm_conto, _
         'an_descr1, an_codfis, tm_tipork, tm_anno, tm_serie, tm_numdoc, mm_riga, tm_hhdaa, mm_codart, Quant, mo_ep, qta_alcolica, _
-        'MostoLitriIniziali, MostoLitriFinali, Ettogrado, negoz_altro, NumeroDAS, PosizioneFiscale, AccisaErariale, SezioneRegistro, Descrizione
+        'MostoLitriIniziali, MostoLitriFinali, Ettogrado, negoz_altro, NumeroDAS, PosizioneFiscale, AccisaErariale, SezioneRegistro, Descrizione, DenominazioneOrigine
         Me.New()
         ' Every attribute is read inside its own Try. A missing attribute makes Attribute return
         ' Nothing, so .Value throws and the fallback is used. Date.Parse follows the current
@@ -916,6 +916,12 @@ Public Class tmpMovimenti
         Catch ex As Exception
             Me._SezioneRegistro = ""
             Me._Descrizione = ""
+        End Try
+
+        Try
+            Me._DenominazioneOrigine = xl.Attribute("DenominazioneOrigine").Value
+        Catch ex As Exception
+            Me._DenominazioneOrigine = ""
         End Try
 
         ' The three DAA values are read as a group. A failure on any one of them sets
@@ -1240,6 +1246,7 @@ Public Class tmpMovimenti
             xnMovimento.SetAttributeValue("AccisaErariale", _AccisaErariale.ToString)
             xnMovimento.SetAttributeValue("SezioneRegistro", _SezioneRegistro)
             xnMovimento.SetAttributeValue("Descrizione", _Descrizione)
+            xnMovimento.SetAttributeValue("DenominazioneOrigine", _DenominazioneOrigine)
             xnMovimento.SetAttributeValue("NumProgressivoDAA", _NumProgressivoDAA.ToString)
             xnMovimento.SetAttributeValue("NumLocaleDAA", _NumLocaleDAA)
             xnMovimento.SetAttributeValue("ProgressivoDettagliDAA", _ProgressivoDettagliDAA.ToString)
