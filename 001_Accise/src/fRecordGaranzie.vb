@@ -105,8 +105,8 @@ Public Class fRecordGaranzie
 
         ' The record being edited is itself in oDT (BS.AddNew adds new ones to it), so a count of
         ' 1 is expected. More than 1 means another record has the same DataRiferimento. The match
-        ' is on the full DateTime value, and the message shows even when ValidateChildren already
-        ' failed.
+        ' is on the day, whatever the time of day, and the message shows even when
+        ' ValidateChildren already failed.
         If oDT.LongCount(AddressOf CercaPerData) > 1 Then
             Libreria.Funzioni.Messaggio("Inserire un solo record per data di riferimento", mApp.Titolo)
             ControlloDati = False
@@ -114,7 +114,7 @@ Public Class fRecordGaranzie
     End Function
 
     Private Function CercaPerData(ByVal ele As tmpGaranzie) As Boolean
-        If ele.DataRiferimento = dtpDataRiferimento.Value Then
+        If ele.DataRiferimento.Date = dtpDataRiferimento.Value.Date Then
             Return True
         Else
             Return False

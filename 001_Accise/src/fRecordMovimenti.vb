@@ -387,9 +387,9 @@ Public Class fRecordMovimenti
     Private Function UltimoProgressivo(ByVal dt As Date, ByVal TipoRegistro As String, ByVal CodiceUfficio As String, ByVal AnnoProtocollo As Integer, ByVal NumProtocollo As String) As Integer
         Dim myP As Integer = 0
         For Each myMovimento As tmpMovimenti In oDT
-            ' Dates are compared with full DateTime equality, so a different time of day on the
-            ' same date does not count as a match.
-            If myMovimento.DataSpedizione = dt AndAlso myMovimento.CodiceUfficio = CodiceUfficio AndAlso myMovimento.TipoRegistro = TipoRegistro AndAlso myMovimento.AnnoProtocollo = AnnoProtocollo AndAlso myMovimento.NumeroProtocollo = NumProtocollo Then
+            ' Dates are compared by day, so a different time of day on the same date still
+            ' counts as a match.
+            If myMovimento.DataSpedizione.Date = dt.Date AndAlso myMovimento.CodiceUfficio = CodiceUfficio AndAlso myMovimento.TipoRegistro = TipoRegistro AndAlso myMovimento.AnnoProtocollo = AnnoProtocollo AndAlso myMovimento.NumeroProtocollo = NumProtocollo Then
                 If myMovimento.ProgressivoRecord > myP Then
                     myP = myMovimento.ProgressivoRecord
                 End If

@@ -321,14 +321,14 @@ Public Class fRecordMovimentiB
 #Region "Calcolo del progressivo giornaliero"
 
     ''' <summary>
-    ''' Returns the highest ProgressivoRecord among the list's records whose DataSpedizione equals
-    ''' dt exactly, time included. It returns 0 when there is none, so the first record of a date
-    ''' gets 1.
+    ''' Returns the highest ProgressivoRecord among the list's records whose DataSpedizione falls
+    ''' on the day of dt, whatever the time of day. It returns 0 when there is none, so the first
+    ''' record of a date gets 1.
     ''' </summary>
     Private Function UltimoProgressivo(ByVal dt As DateTime) As Integer
         Dim ur As Integer = 0
         For Each i As tmpMovimentoB In oDT
-            If i.DataSpedizione = dt _
+            If i.DataSpedizione.Date = dt.Date _
                 AndAlso i.ProgressivoRecord > ur Then
                 ur = i.ProgressivoRecord
             End If

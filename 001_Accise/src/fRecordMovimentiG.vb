@@ -246,8 +246,8 @@ Public Class fRecordMovimentiG
     Private Function UltimoProgressivo(ByVal dt As Date) As Integer
         Dim vUltimoProgressivo As Integer = 0
         For Each vRec In oDT
-            ' Dates must match exactly, including any time part.
-            If vRec.DataRiferimento = dt Then
+            ' Dates must fall on the same day, whatever their time part.
+            If vRec.DataRiferimento.Date = dt.Date Then
                 If vRec.ProgressivoRecord > vUltimoProgressivo Then vUltimoProgressivo = vRec.ProgressivoRecord
             End If
         Next
