@@ -26,6 +26,7 @@ Public Class DAATest
             "DataSpedizione" & New String(";"c, 41),
             Spedizione(Partenza, "W200", "450", "600", "12,5"),
             Spedizione(Partenza, "W200", "225", "300", "12,5"),
+            Spedizione(Partenza, "W200", "50", "60", "12,5") & "x",
             Spedizione(Partenza, "S200", "100", "100", "40")})
         File.WriteAllLines(Path.Combine(Cartella, Global.Accise.My.MySettings.Default.NomeFileAliquote), {
             "Stato;Tipo;Generica" & New String(";"c, 16),
@@ -42,7 +43,8 @@ Public Class DAATest
                 Chiama(Modulo, "CambiaPannello", 1)
                 Chiama(Modulo, "CaricaMovimenti", True)
 
-                ' Rows of the same product and grade are merged; each has its packages.
+                ' Rows of the same product and grade are merged; each has its packages. A row whose
+                ' gross weight is not a number is refused whole, and adds nothing to the sums.
                 Dim Righe = Modulo.dgvDettagliDAA.Rows.Cast(Of DataGridViewRow).ToList
                 Assert.Equal({"W200", "S200"}, Righe.Select(Function(r) CStr(r.Cells("CodiceCPA").Value)))
                 Assert.Equal({675D, 100D}, Righe.Select(Function(r) CDec(r.Cells("Quantita").Value)))
@@ -77,6 +79,11 @@ Public Class DAATest
                 Assert.StartsWith("IE815IT00AVB00001Z     LOC7", Flusso(1))
                 Assert.Contains("A" & vbTab & "0002" & vbTab & "0001" & vbTab, Flusso(1))
                 Assert.Contains("C" & vbTab & "0003" & vbTab, Flusso(2))
+
+                ' A guarantor left half filled fails the file: no cut A line is written.
+                Modulo.dgvGaranti.Rows(Modulo.dgvGaranti.Rows.Add()).Cells("ProgressivoGaranti").Value = 1
+                Chiama(Modulo, "GeneraFile")
+                Assert.DoesNotContain(File.ReadAllLines(Path.Combine(Cartella, Modulo.tbNomeFlusso.Text)), Function(r) r.Contains("A" & vbTab & "0002"))
             End Using
         Finally
             Global.Accise.My.MySettings.Default("ImportaDaFileDiTesto") = False

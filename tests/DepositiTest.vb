@@ -39,8 +39,10 @@ Public Class DepositiTest
             Modulo.tbCauzioneDisponibile.Text = "2.000,00"
             Chiama(Modulo, "CambiaPannello", 1)
             ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoB("1000"), Nothing, EventArgs.Empty)
-            ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoB("500"), Nothing, EventArgs.Empty)
             Dim Movimenti = Campo(Of List(Of tmpMovimentoB))(Modulo, "Movimenti")
+            ' A movement stored with a time of day still counts for its date.
+            Movimenti(0).DataSpedizione = #3/2/2026 10:30:00 AM#
+            ChiamaConDialogo(Modulo, "BNMovimentiAddNewItem_Click", MovimentoB("500"), Nothing, EventArgs.Empty)
             ' The daily progressive: the second movement of the same date gets 2.
             Assert.Equal({1, 2}, Movimenti.Select(Function(m) m.ProgressivoRecord))
             Assert.Equal({"E430", "E430"}, Movimenti.Select(Function(m) m.Prodotto_CPA))
@@ -63,6 +65,16 @@ Public Class DepositiTest
             Chiama(Modulo, "CambiaPannello", 1)
             ChiamaConDialogo(Modulo, "BNGaranzieAggiungi_Click", Compila("dtpDataRiferimento=02/03/2026", "cbTipoRichiesta=I", "tbImpegnato=300"), Nothing, EventArgs.Empty)
             Assert.Equal(1700D, Campo(Of List(Of tmpGaranzie))(Modulo, "Garanzie").Single.ImportoDisponibile)
+            ' One guarantee a date: a second one for 2 March is refused, even where the first
+            ' carries a time of day.
+            Campo(Of List(Of tmpGaranzie))(Modulo, "Garanzie").Single.DataRiferimento = #3/2/2026 10:30:00 AM#
+            Dim Accettata As Boolean = True
+            ChiamaConDialogo(Modulo, "BNGaranzieAggiungi_Click", Sub(Finestra)
+                                                                     Imposta(Finestra, "dtpDataRiferimento", "02/03/2026")
+                                                                     Accettata = CBool(Chiama(Finestra, "ControlloDati"))
+                                                                     Chiama(Finestra, "pbAnnulla_Click", Nothing, EventArgs.Empty)
+                                                                 End Sub, Nothing, EventArgs.Empty)
+            Assert.False(Accettata)
             ' Saving after Nuovo writes no movements, so none are read back.
             Chiama(Modulo, "btnNuovo_Click", Nothing, EventArgs.Empty)
             Chiama(Modulo, "SalvaSituazione")

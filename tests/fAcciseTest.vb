@@ -99,12 +99,14 @@ Public Class fAcciseTest
             Modulo.tbNumProtocollo.Text = "1"
             Chiama(Modulo, "CaricaMovimenti", False)
             Dim Movimenti = Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti")
-            Movimenti.Add(New tmpMovimenti(#3/2/2026#, "", "", 2026, "1"))
+            Movimenti.Add(New tmpMovimenti(#3/2/2026#, "", "", 2026, "1") With {.DenominazioneOrigine = "DOC"})
             Chiama(Modulo, "SalvaSituazione")
             Chiama(Modulo, "btnNuovo_Click", Nothing, EventArgs.Empty)
             Assert.Null(Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti"))
             Chiama(Modulo, "RicaricaSituazione")
             Assert.Equal(#3/2/2026#, Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti").Single.DataSpedizione)
+            ' The designation of origin read from the ERP is saved with the movement.
+            Assert.Equal("DOC", Campo(Of List(Of tmpMovimenti))(Modulo, "Movimenti").Single.DenominazioneOrigine)
         End Using
     End Sub
 
